@@ -1,0 +1,53 @@
+Partial Class frmMakeSC
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents ViewLiveButn As System.Windows.Forms.Button
+    Friend WithEvents DoSeatsButn As System.Windows.Forms.Button
+    Friend WithEvents TabPage6 As System.Windows.Forms.TabPage
+    Friend WithEvents SaveWorkButn As System.Windows.Forms.Button
+    Friend WithEvents NumbText As System.Windows.Forms.TextBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents RevertButn As System.Windows.Forms.Button
+    Friend WithEvents SeatsLbl As System.Windows.Forms.Label
+    Friend WithEvents RowLbl As System.Windows.Forms.Label
+    Friend WithEvents RowScroll As System.Windows.Forms.VScrollBar
+    Friend WithEvents RemoveButn As System.Windows.Forms.Button
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents BacktoSeatButn As System.Windows.Forms.Button
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents ADAButn As System.Windows.Forms.Button
+    Friend WithEvents ObstructButn As System.Windows.Forms.Button
+    Friend WithEvents SectionList As System.Windows.Forms.ComboBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents CancelSelect2Butn As System.Windows.Forms.Button
+    Friend WithEvents AisleIndText As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents SeatPlanList As System.Windows.Forms.ComboBox
+    Friend WithEvents RsrvdImg As System.Windows.Forms.PictureBox
+    Friend WithEvents frmLabel As System.Windows.Forms.Label
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents AssignKnownAsButn As System.Windows.Forms.Button
+    Friend WithEvents KnownAsText As System.Windows.Forms.TextBox
+    Friend WithEvents ThenGoOpt1 As System.Windows.Forms.RadioButton
+    Friend WithEvents ThenGoOptL As System.Windows.Forms.RadioButton
+    Friend WithEvents ThenGoOptR As System.Windows.Forms.RadioButton
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents StartWithText As System.Windows.Forms.TextBox
+    Friend WithEvents IncrOpt1 As System.Windows.Forms.RadioButton
+    Friend WithEvents IncrOpt2 As System.Windows.Forms.RadioButton
+    Friend WithEvents IncrOptX As System.Windows.Forms.RadioButton
+    Friend WithEvents IncText As System.Windows.Forms.TextBox
+    Friend WithEvents BeginL As System.Windows.Forms.RadioButton
+    Friend WithEvents BeginR As System.Windows.Forms.RadioButton
+    Friend WithEvents GOButn As System.Windows.Forms.Button
+    Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
+    Friend WithEvents MT_Image As System.Windows.Forms.PictureBox
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+End Class
