@@ -17,6 +17,108 @@ namespace VIEWPR32Lib {
     public interface _DViewPro {
         
         /// <summary>
+        /// The control's properties. Distances are in twips, FontSize in points and TextAngle in tenths
+        /// of a degree. Setting Text draws it at CurrentX/CurrentY with the current font; setting
+        /// CalcTextWidth only measures, into ObjectWidth; setting Table, Footer or Picture draws one
+        /// table row, the page footer or the picture. Action starts a preview or a print.
+        /// </summary>
+        [DispId(1)]
+        enumAction Action { get; set; }
+        
+        [DispId(2)]
+        int CurrentX { get; set; }
+        
+        [DispId(3)]
+        int CurrentY { get; set; }
+        
+        [DispId(4)]
+        string Text { get; set; }
+        
+        [DispId(5)]
+        enumFontName FontName { get; set; }
+        
+        [DispId(6)]
+        short FontSize { get; set; }
+        
+        [DispId(7)]
+        bool FontBold { get; set; }
+        
+        [DispId(8)]
+        bool FontItalic { get; set; }
+        
+        [DispId(9)]
+        string CalcTextWidth { get; set; }
+        
+        [DispId(10)]
+        int ObjectWidth { get; set; }
+        
+        [DispId(11)]
+        int ObjectHeight { get; set; }
+        
+        [DispId(12)]
+        enumOrientation Orientation { get; set; }
+        
+        [DispId(13)]
+        enumPageSize PageSize { get; set; }
+        
+        [DispId(14)]
+        int PageWidth { get; set; }
+        
+        [DispId(15)]
+        int PageHeight { get; set; }
+        
+        [DispId(16)]
+        int MarginLeft { get; set; }
+        
+        [DispId(17)]
+        int MarginTop { get; set; }
+        
+        [DispId(18)]
+        int MarginRight { get; set; }
+        
+        [DispId(19)]
+        int MarginBottom { get; set; }
+        
+        [DispId(20)]
+        int ObjectMarginHorz { get; set; }
+        
+        [DispId(21)]
+        int ObjectMarginVert { get; set; }
+        
+        [DispId(22)]
+        short TextAngle { get; set; }
+        
+        [DispId(23)]
+        enumPenStyle PenStyle { get; set; }
+        
+        [DispId(24)]
+        object Picture { get; set; }
+        
+        [DispId(25)]
+        enumPrintDialog PrintDialog { get; set; }
+        
+        [DispId(26)]
+        short CurrentPage { get; set; }
+        
+        [DispId(27)]
+        short TotalPages { get; }
+        
+        [DispId(28)]
+        short Zoom { get; set; }
+        
+        [DispId(29)]
+        string Table { get; set; }
+        
+        [DispId(30)]
+        string TableFormat { get; set; }
+        
+        [DispId(31)]
+        string Footer { get; set; }
+        
+        [DispId(32)]
+        enumObjectAlign ObjectAlign { get; set; }
+        
+        /// <summary>
         /// PreserveSig means the value declared here is the raw value the method returns, with no
         /// HRESULT-to-exception conversion. Callers must check the returned short themselves,
         /// because a failure inside the control does not necessarily surface as a .NET exception.

@@ -20,5 +20,7 @@ namespace VIEWPR32Lib
 		FontTerminal = 12,
 		FontTimesNewRoman = 13,
 		FontWingdings = 14,
+		// The font named by the last SetCustomFontName call.
+		FontCustom = 15,
 	}
 }

@@ -140,7 +140,7 @@ Public Class frmPrintHouse
             MsgBox("There was an error retrieving the TICKET_TEMPLATEs: " + theDBClass.DBErrorString, MsgBoxStyle.Information, "Sorry")
             Exit Sub
         ElseIf MTData IsNot Nothing AndAlso MTData.Tables(0).Rows.Count() Then
-            If MTData.Tables(0).Rows(0).Item("Height") > MTData.Tables(0).Rows(0).Item("Width") Then ViewPro1.Orientation = enumOrientation.VP_PORTRAIT
+            If MTData.Tables(0).Rows(0).Item("Height") > MTData.Tables(0).Rows(0).Item("Width") Then ViewPro1.Orientation = enumOrientation.Portrait
 
             Height = CDbl(MTData.Tables(0).Rows(0).Item("Height"))
             Width = CDbl(MTData.Tables(0).Rows(0).Item("Width"))
@@ -172,18 +172,18 @@ Public Class frmPrintHouse
         ViewPro1.MarginRight = 0
         ViewPro1.MarginBottom = 0
         If DONOTSET_PAPERSIZE Then
-            ViewPro1.Orientation = enumOrientation.VP_LANDSCAPE
+            ViewPro1.Orientation = enumOrientation.Landscape
         Else
-            ViewPro1.PageSize = VIEWPR32Lib.enumPageSize.VP_PGSIZE_USER
+            ViewPro1.PageSize = VIEWPR32Lib.enumPageSize.PaperCustomSize
             If Width > Height Then
-                ViewPro1.Orientation = enumOrientation.VP_LANDSCAPE
+                ViewPro1.Orientation = enumOrientation.Landscape
                 ' 1440 is the number of twips in an inch, so template sizes are taken as inches.
                 ' In landscape the page dimensions are swapped: Width 5.5 and Height 2 give
                 ' PageHeight 7920 and PageWidth 2880.
                 ViewPro1.PageHeight = 1440 * Width
                 ViewPro1.PageWidth = 1440 * Height
             Else
-                ViewPro1.Orientation = enumOrientation.VP_PORTRAIT
+                ViewPro1.Orientation = enumOrientation.Portrait
                 ViewPro1.PageHeight = 1440 * Height
                 ViewPro1.PageWidth = 1440 * Width
             End If
@@ -224,7 +224,7 @@ Public Class frmPrintHouse
                     T = Format(CDate(DateText.Text), "MM/dd/yyyy")
             End Select
 
-            ViewPro1.FontName = VIEWPR32Lib.enumFontName.VP_FONT_NAME_CUSTOM
+            ViewPro1.FontName = VIEWPR32Lib.enumFontName.FontCustom
             ViewPro1.SetCustomFontName(MTData.Tables(0).Rows(Count).Item("objFontFace"))
             ViewPro1.FontSize = CShort(MTData.Tables(0).Rows(Count).Item("objFontSize"))
             ViewPro1.FontBold = CBool(MTData.Tables(0).Rows(Count).Item("objFontBold"))
@@ -254,11 +254,11 @@ Public Class frmPrintHouse
             VPFrame.Left = 54
             VPFrame.Top = 52
             VPFrame.Visible = True
-            ViewPro1.Action = enumAction.VP_ACTION_UPDATE
+            ViewPro1.Action = enumAction.Preview
             ViewPro1.Visible = True
             VPFrame.BringToFront()
         Else
-            ViewPro1.Action = VIEWPR32Lib.enumAction.VP_ACTION_PRINTDOC
+            ViewPro1.Action = VIEWPR32Lib.enumAction.Print
         End If
     End Sub
 
@@ -359,7 +359,7 @@ Public Class frmPrintHouse
                     Me.Cursor = Cursors.Default
                     Exit Sub
                 ElseIf MTData IsNot Nothing AndAlso MTData.Tables(0).Rows.Count() Then
-                    If MTData.Tables(0).Rows(0).Item("Height") > MTData.Tables(0).Rows(0).Item("Width") Then ViewPro1.Orientation = enumOrientation.VP_PORTRAIT
+                    If MTData.Tables(0).Rows(0).Item("Height") > MTData.Tables(0).Rows(0).Item("Width") Then ViewPro1.Orientation = enumOrientation.Portrait
 
                     Height = CDbl(MTData.Tables(0).Rows(0).Item("Height"))
                     Width = CDbl(MTData.Tables(0).Rows(0).Item("Width"))
@@ -394,15 +394,15 @@ Public Class frmPrintHouse
             ViewPro1.MarginRight = 0
             ViewPro1.MarginBottom = 0
             If DONOTSET_PAPERSIZE Then
-                ViewPro1.Orientation = enumOrientation.VP_LANDSCAPE
+                ViewPro1.Orientation = enumOrientation.Landscape
             Else
-                ViewPro1.PageSize = VIEWPR32Lib.enumPageSize.VP_PGSIZE_USER
+                ViewPro1.PageSize = VIEWPR32Lib.enumPageSize.PaperCustomSize
                 If Width > Height Then
-                    ViewPro1.Orientation = enumOrientation.VP_LANDSCAPE
+                    ViewPro1.Orientation = enumOrientation.Landscape
                     ViewPro1.PageHeight = 1440 * Width
                     ViewPro1.PageWidth = 1440 * Height
                 Else
-                    ViewPro1.Orientation = enumOrientation.VP_PORTRAIT
+                    ViewPro1.Orientation = enumOrientation.Portrait
                     ViewPro1.PageHeight = 1440 * Height
                     ViewPro1.PageWidth = 1440 * Width
                 End If
@@ -455,7 +455,7 @@ Public Class frmPrintHouse
                         T = Format(CDate(DateText.Text), "MM/dd/yyyy")
                 End Select
 
-                ViewPro1.FontName = VIEWPR32Lib.enumFontName.VP_FONT_NAME_CUSTOM
+                ViewPro1.FontName = VIEWPR32Lib.enumFontName.FontCustom
                 ViewPro1.SetCustomFontName(MTData.Tables(0).Rows(Count).Item("objFontFace"))
                 ViewPro1.FontSize = CShort(MTData.Tables(0).Rows(Count).Item("objFontSize"))
                 ViewPro1.FontBold = CBool(MTData.Tables(0).Rows(Count).Item("objFontBold"))
@@ -481,7 +481,7 @@ Public Class frmPrintHouse
         ViewPro1.EndDoc()
         ViewPro1.CurrentPage = 1
         ' The print setup dialog is requested before the page range is sent to the printer.
-        ViewPro1.PrintDialog = enumPrintDialog.VP_SETUP
+        ViewPro1.PrintDialog = enumPrintDialog.PrintDlgSetup
         ' After the For loop, Loop1 is one past the last row index, which equals the seat count.
         ' With 12 seats, Loop1 ends at 12 and pages 1 to 12 are printed, one per seat.
         ViewPro1.PrintPages(1, Loop1)

@@ -178,14 +178,14 @@ Partial Public Class frmShows
                 ' With this flag set, only the orientation is set and the paper size is left as it
                 ' is.
                 If DONOTSET_PAPERSIZE Then
-                    ViewPro1.Orientation = VIEWPR32Lib.enumOrientation.ORIENT_LANDSCAPE
+                    ViewPro1.Orientation = VIEWPR32Lib.enumOrientation.Landscape
                 Else
-                    ViewPro1.PageSize = VIEWPR32Lib.enumPageSize.PS_CUSTOM
+                    ViewPro1.PageSize = VIEWPR32Lib.enumPageSize.PaperCustomSize
 
                     'First change the width and height
                     If Val(thisPrRS.Tables(0).Rows(0).Item("Width").ToString()) > Val(thisPrRS.Tables(0).Rows(0).Item("Height").ToString()) Then
                         'Landscape
-                        ViewPro1.Orientation = VIEWPR32Lib.enumOrientation.ORIENT_LANDSCAPE
+                        ViewPro1.Orientation = VIEWPR32Lib.enumOrientation.Landscape
                         ' Width and height are scaled by 1440 twips per inch. When the template is
                         ' wider than tall, the values are swapped and the page is turned
                         ' landscape. A 5.5 x 2 template gives PageHeight 7920 and PageWidth 2880.
@@ -193,7 +193,7 @@ Partial Public Class frmShows
                         ViewPro1.PageWidth = 1440 * Val(thisPrRS.Tables(0).Rows(0).Item("Height").ToString())
                     Else
                         'Portrait
-                        ViewPro1.Orientation = VIEWPR32Lib.enumOrientation.ORIENT_PORTRAIT
+                        ViewPro1.Orientation = VIEWPR32Lib.enumOrientation.Portrait
                         ViewPro1.PageHeight = 1440 * Val(thisPrRS.Tables(0).Rows(0).Item("Height").ToString())
                         ViewPro1.PageWidth = 1440 * Val(thisPrRS.Tables(0).Rows(0).Item("Width").ToString())
                     End If
@@ -300,7 +300,7 @@ Partial Public Class frmShows
                     End Select
                     ' The font must be set before the text is measured, because the width depends
                     ' on it.
-                    ViewPro1.FontName = VIEWPR32Lib.enumFontName.FN_CUSTOM
+                    ViewPro1.FontName = VIEWPR32Lib.enumFontName.FontCustom
                     ViewPro1.SetCustomFontName(thisPrRS.Tables(0).Rows(thisRec).Item("objFontFace"))
                     ViewPro1.FontSize = thisPrRS.Tables(0).Rows(thisRec).Item("objFontSize")
                     ViewPro1.FontBold = thisPrRS.Tables(0).Rows(thisRec).Item("objFontBold")
@@ -327,7 +327,7 @@ Partial Public Class frmShows
         ' user picks a printer.
         ViewPro1.EndDoc()
         ViewPro1.CurrentPage = 1
-        ViewPro1.PrintDialog = VIEWPR32Lib.enumPrintDialog.PD_PROMPTUSER
+        ViewPro1.PrintDialog = VIEWPR32Lib.enumPrintDialog.PrintDlgSetup
         ViewPro1.PrintPages(1, ViewPro1.TotalPages)
         Me.Enabled = True
     End Sub

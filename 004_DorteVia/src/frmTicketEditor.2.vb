@@ -427,7 +427,7 @@ Partial Public Class frmTicketEditor
             aTextObject(theObjectCount).TextAlign = IIf(LeftJustify.Checked, HorizontalAlignment.Left, HorizontalAlignment.Center)
 
             'Set Font and Size
-            ViewPro1.FontName = enumFontName.vpFontCustom
+            ViewPro1.FontName = enumFontName.FontCustom
             ViewPro1.SetCustomFontName(aTextObject(theObjectCount).Font.Name)
             ViewPro1.FontSize = aTextObject(theObjectCount).Font.Size
             ViewPro1.FontBold = aTextObject(theObjectCount).Font.Bold
@@ -602,7 +602,7 @@ Partial Public Class frmTicketEditor
         aTextObject(theSelectedObjectIndex).Font = newfont
 
         'and force the ViewPro object on this form to resize according to the newest font:
-        ViewPro1.FontName = enumFontName.vpFontCustom
+        ViewPro1.FontName = enumFontName.FontCustom
         ViewPro1.SetCustomFontName(aTextObject(theSelectedObjectIndex).Font.Name)
         ViewPro1.FontSize = aTextObject(theSelectedObjectIndex).Font.Size
         ViewPro1.FontBold = aTextObject(theSelectedObjectIndex).Font.Bold

@@ -223,18 +223,18 @@ Partial Public Class frmTicketEditor
 		ViewPro1.MarginBottom = 0
 		' With this set, only the orientation is forced and the page size is left unchanged.
 		If DONOTSET_PAPERSIZE Then
-			ViewPro1.Orientation = VIEWPR32Lib.enumOrientation.orLandscape
+			ViewPro1.Orientation = VIEWPR32Lib.enumOrientation.Landscape
 		Else
-			ViewPro1.PageSize = VIEWPR32Lib.enumPageSize.psUser
+			ViewPro1.PageSize = VIEWPR32Lib.enumPageSize.PaperCustomSize
 			If Val(WidthText.Text) > Val(HeightText.Text) Then
 				'Landscape
-				ViewPro1.Orientation = VIEWPR32Lib.enumOrientation.orLandscape
+				ViewPro1.Orientation = VIEWPR32Lib.enumOrientation.Landscape
 				' Landscape swaps the axes: page height comes from the ticket width. With width
 				' 5.5 in and left margin 0.25 in, 1440*5.5 + 0.25*1440 = 8280 twips.
 				ViewPro1.PageHeight = CDbl(1440.0#) * CDbl(Val(WidthText.Text)) + CDbl(LMARG * 1440)
 				ViewPro1.PageWidth = CDbl(1440.0#) * CDbl(Val(HeightText.Text)) + CDbl(TMARG * 1440)
 			Else
-				ViewPro1.Orientation = VIEWPR32Lib.enumOrientation.orPortrait
+				ViewPro1.Orientation = VIEWPR32Lib.enumOrientation.Portrait
 				ViewPro1.PageHeight = CDbl(1440.0#) * CDbl(Val(HeightText.Text)) + CDbl(TMARG * 1440)
 				ViewPro1.PageWidth = CDbl(1440.0#) * CDbl(Val(WidthText.Text)) + CDbl(LMARG * 1440)
 			End If
@@ -281,7 +281,7 @@ Partial Public Class frmTicketEditor
 					For theX = 0 To theBarCode.Length - 1
 						thePrintString = theBarCode.Substring(theX, 1)
 						ViewPro1.CalcTextWidth = thePrintString
-						If (ViewPro1.Orientation = VIEWPR32Lib.enumOrientation.orPortrait) Then
+						If (ViewPro1.Orientation = VIEWPR32Lib.enumOrientation.Portrait) Then
 							ViewPro1.TextAngle = 0
 							ViewPro1.CurrentX = ViewPro1.CurrentX + ViewPro1.ObjectWidth + 30
 						Else
@@ -512,7 +512,7 @@ Partial Public Class frmTicketEditor
 			tmpS0 = CDbl(tmpS0 * 1440.0# + 10.0#)
 			tmpS1 = CDbl(tmpS1 * 1440.0# + 10.0#)
 
-			ViewPro1.PenStyle = VIEWPR32Lib.enumPenStyle.penSolid
+			ViewPro1.PenStyle = VIEWPR32Lib.enumPenStyle.Solid
 			ViewPro1.DrawRectangle2(CInt(10 + LMARG * 1440), CInt(10 + TMARG * 1440), CInt(tmpS0), CInt(tmpS1))
 		End If
 
@@ -527,11 +527,11 @@ Partial Public Class frmTicketEditor
 			VPFrame.Left = 10
 			VPFrame.Top = 10
 			VPFrame.Visible = True
-			ViewPro1.Action = VIEWPR32Lib.enumAction.acPreview
+			ViewPro1.Action = VIEWPR32Lib.enumAction.Preview
 			ViewPro1.Visible = True
 			VPFrame.BringToFront()
 		Else
-			ViewPro1.Action = VIEWPR32Lib.enumAction.acPrint
+			ViewPro1.Action = VIEWPR32Lib.enumAction.Print
 		End If
 
 
