@@ -232,33 +232,33 @@ Partial Public Class frmShows
                     ' Object types not listed below print as an empty string.
                     theKey = ""
                     Select Case CInt(thisPrRS.Tables(0).Rows(thisRec).Item("objTypeID"))
-                        Case TOKEN_TYPES.TT_LITERALCHARS_UNDR
+                        Case objTypeTextBox
                             theKey = CStr(thisPrRS.Tables(0).Rows(thisRec).Item("objObjectText"))
-                        Case TOKEN_TYPES.TT_SSTFLITERAL
+                        Case objTypePKGTextBox
                             theKey = CStr(thisPrRS.Tables(0).Rows(thisRec).Item("objObjectText"))
 
-                        Case TOKEN_TYPES.TT_CUSTOMTEXT
+                        Case objTypeShowName
                             theKey = theCustomText
-                        Case TOKEN_TYPES.TT_PERFDATE
+                        Case objTypePerformanceDate
                             theKey = Format(CDate(thePerfString.Substring(4)), "dddd MMMM d, yyyy")
-                        Case TOKEN_TYPES.TT_SHOWCODE
+                        Case objTypeSeat
                             theKey = theShowCode
-                        Case TOKEN_TYPES.TT_PERFTIME
+                        Case objTypePerformanceTime
                             theKey = Format(CDate(thePerfString.Substring(thePerfString.Length - 8, 8)), "hh:mm tt")
-                        Case TOKEN_TYPES.TT_PERFNAME
+                        Case objTypeTheaterSection
                             theKey = theSectionDesc
-                        Case TOKEN_TYPES.TT_PRICE
+                        Case objTypeTicketAmount
                             theKey = Format(thePrice, "Currency")
                             theDblTotal = theDblTotal + thePrice
-                        Case TOKEN_TYPES.TT_UNSORTEDPKG
+                        Case objTypePKGAllocAmt
                             theKey = "$PKG.$$"
-                        Case TOKEN_TYPES.TT_CUSTNAME
+                        Case objTypeCustName
                             theKey = theCustName
-                        Case TOKEN_TYPES.TT_CUSTSTREET
+                        Case objTypeCustAddr1
                             theKey = theCustStreet
-                        Case TOKEN_TYPES.TT_CUSTSTREET2
+                        Case objTypeCustAddr2
                             theKey = theCustStreet2
-                        Case TOKEN_TYPES.TT_CUSTCITY
+                        Case objTypeCustCityState
                             theKey = theCustCity
                             ' A city longer than 17 characters is cut to its first 17 characters
                             ' plus a space and its last two characters, but only when its last
@@ -271,29 +271,29 @@ Partial Public Class frmShows
                                     theKey = theKey.Substring(0, 17) & " " & theKey.Substring(theKey.Length - 2, 2)
                                 End If
                             End If
-                        Case TOKEN_TYPES.TT_CUSTZIP
+                        Case objTypeCustZip
                             theKey = theCustZip
-                        Case TOKEN_TYPES.TT_SELCCRDTYP
+                        Case objTypeCardNumber
                             theKey = "xxxx-xxxx-xxxx-0000"
-                        Case TOKEN_TYPES.TT_TKTRECIPT
+                        Case objTypeThisIsYourReceipt
                             theKey = "This Is Your Receipt"
-                        Case TOKEN_TYPES.TT_SECTIONDESC
+                        Case objTypePrModelDesc
                             theKey = theShowName
-                        Case TOKEN_TYPES.TT_CHARGEDESC
+                        Case objTypePrCatDesc
                             theKey = theChDesc
-                        Case TOKEN_TYPES.TT_SECTIONNAME
+                        Case objTypeAisleIndicator
                             theKey = theTicketImage
-                        Case TOKEN_TYPES.TT_SSTF1
+                        Case objTypeSFT1
                             theKey = SSTF1.Text
-                        Case TOKEN_TYPES.TT_SSTF2
+                        Case objTypeSFT2
                             theKey = SSTF2.Text
-                        Case TOKEN_TYPES.TT_SSTF3
+                        Case objTypeSFT3
                             theKey = SSTF3.Text
-                        Case TOKEN_TYPES.TT_SSTF4
+                        Case objTypeSFT4
                             theKey = SSTF4.Text
-                        Case TOKEN_TYPES.TT_PERFDATESHORT
+                        Case objTypePerfDateShort
                             theKey = Format(CDate(thePerfString.Substring(4)), "MM/dd/yyyy")
-                        Case TOKEN_TYPES.TT_SEATNO
+                        Case objTypeSeat
                             ' continuationMark is always empty in this method, so a seat number
                             ' prints blank.
                             theKey = continuationMark

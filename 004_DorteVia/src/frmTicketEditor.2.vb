@@ -45,44 +45,44 @@ Partial Public Class frmTicketEditor
 
         'Load up the ComboBox with the available object types:
 
-        TicketObjList.Items.Add("The Show Name" & Space(100) & "|" & tobject_show)
+        TicketObjList.Items.Add("The Show Name" & Space(100) & "|" & objTypeShowName)
         ' Each entry is a display label padded with 100 spaces, then "|", then the object type
         ' code. The padding pushes the code out of sight in the list, and the code is read back by
         ' splitting on "|" and taking element 1.
-        TicketObjList.Items.Add("The Performance Date (full)" & Space(100) & "|" & tobject_performancedate)
-        TicketObjList.Items.Add("The Performance Date (short)" & Space(100) & "|" & tobject_perfdatefromdate)
+        TicketObjList.Items.Add("The Performance Date (full)" & Space(100) & "|" & objTypePerformanceDate)
+        TicketObjList.Items.Add("The Performance Date (short)" & Space(100) & "|" & objTypePerfDateShort)
 
-        TicketObjList.Items.Add("The Performance Time" & Space(100) & "|" & tobject_perftime)
-        TicketObjList.Items.Add("The Seat Location (KnownAs)" & Space(100) & "|" & tobject_seat)
-        TicketObjList.Items.Add("Theater Section" & Space(100) & "|" & tobject_theatersection)
-        TicketObjList.Items.Add("Aisle Indicator" & Space(100) & "|" & tobject_aisleind)
-        TicketObjList.Items.Add("Ticket $Amount" & Space(100) & "|" & tobject_ticketprice)
-        TicketObjList.Items.Add("(PKG)Alloc $Amount" & Space(100) & "|" & tobject_pkg_ticketprice)
-        TicketObjList.Items.Add("Customer Name" & Space(100) & "|" & tobject_buyername)
-        TicketObjList.Items.Add("Customer Last Name Only" & Space(100) & "|" & tobject_custlastonly)
-        TicketObjList.Items.Add("Address Line1" & Space(100) & "|" & tobject_addrline1)
-        TicketObjList.Items.Add("Address Line2" & Space(100) & "|" & tobject_addrline2)
-        TicketObjList.Items.Add("City and " & STATEStr & Space(100) & "|" & tobject_cityandstate)
-        TicketObjList.Items.Add(ZIPPOSTALStr & " Code" & Space(100) & "|" & tobject_zip)
-        TicketObjList.Items.Add("A Generic Textbox" & Space(100) & "|" & tobject_texttext)
-        TicketObjList.Items.Add("A PKG_ONLY Generic Textbox" & Space(100) & "|" & tobject_pkg_texttext)
-        TicketObjList.Items.Add("Credit Card Number" & Space(100) & "|" & tobject_cardnumber)
-        TicketObjList.Items.Add("Receipt Notice" & Space(100) & "|" & tobject_freetext)
-        TicketObjList.Items.Add("Price Model Desc" & Space(100) & "|" & tobject_pricemodeldesc)
-        TicketObjList.Items.Add("Price Code Desc" & Space(100) & "|" & tobject_pricecodedesc)
+        TicketObjList.Items.Add("The Performance Time" & Space(100) & "|" & objTypePerformanceTime)
+        TicketObjList.Items.Add("The Seat Location (KnownAs)" & Space(100) & "|" & objTypeSeat)
+        TicketObjList.Items.Add("Theater Section" & Space(100) & "|" & objTypeTheaterSection)
+        TicketObjList.Items.Add("Aisle Indicator" & Space(100) & "|" & objTypeAisleIndicator)
+        TicketObjList.Items.Add("Ticket $Amount" & Space(100) & "|" & objTypeTicketAmount)
+        TicketObjList.Items.Add("(PKG)Alloc $Amount" & Space(100) & "|" & objTypePKGAllocAmt)
+        TicketObjList.Items.Add("Customer Name" & Space(100) & "|" & objTypeCustName)
+        TicketObjList.Items.Add("Customer Last Name Only" & Space(100) & "|" & objTypeLastNameOnly)
+        TicketObjList.Items.Add("Address Line1" & Space(100) & "|" & objTypeCustAddr1)
+        TicketObjList.Items.Add("Address Line2" & Space(100) & "|" & objTypeCustAddr2)
+        TicketObjList.Items.Add("City and " & STATEStr & Space(100) & "|" & objTypeCustCityState)
+        TicketObjList.Items.Add(ZIPPOSTALStr & " Code" & Space(100) & "|" & objTypeCustZip)
+        TicketObjList.Items.Add("A Generic Textbox" & Space(100) & "|" & objTypeTextBox)
+        TicketObjList.Items.Add("A PKG_ONLY Generic Textbox" & Space(100) & "|" & objTypePKGTextBox)
+        TicketObjList.Items.Add("Credit Card Number" & Space(100) & "|" & objTypeCardNumber)
+        TicketObjList.Items.Add("Receipt Notice" & Space(100) & "|" & objTypeThisIsYourReceipt)
+        TicketObjList.Items.Add("Price Model Desc" & Space(100) & "|" & objTypePrModelDesc)
+        TicketObjList.Items.Add("Price Code Desc" & Space(100) & "|" & objTypePrCatDesc)
 
-        TicketObjList.Items.Add("Service Charge / Ticket" & Space(100) & "|" & tobject_service_charge)
+        TicketObjList.Items.Add("Service Charge / Ticket" & Space(100) & "|" & objTypeServiceCharge)
 
         'ADDITIONAL FIELDS HERE: (18-21)
 
-        TicketObjList.Items.Add("Show Specific Field 1" & Space(100) & "|" & tobject_showspecificfield1)
-        TicketObjList.Items.Add("Show Specific Field  2" & Space(100) & "|" & tobject_showspecificfield2)
-        TicketObjList.Items.Add("Show Specific Field 3" & Space(100) & "|" & tobject_showspecificfield3)
-        TicketObjList.Items.Add("Show Specific Field 4" & Space(100) & "|" & tobject_showspecificfield4)
+        TicketObjList.Items.Add("Show Specific Field 1" & Space(100) & "|" & objTypeSFT1)
+        TicketObjList.Items.Add("Show Specific Field  2" & Space(100) & "|" & objTypeSFT2)
+        TicketObjList.Items.Add("Show Specific Field 3" & Space(100) & "|" & objTypeSFT3)
+        TicketObjList.Items.Add("Show Specific Field 4" & Space(100) & "|" & objTypeSFT4)
 
-        TicketObjList.Items.Add("LOGO" & Space(100) & "|" & tobject_image)
+        TicketObjList.Items.Add("LOGO" & Space(100) & "|" & objTypeImage)
 
-        TicketObjList.Items.Add("BAR CODE" & Space(100) & "|" & tobject_barcode)
+        TicketObjList.Items.Add("BAR CODE" & Space(100) & "|" & objTypeBarCode)
 
         loadTicketTemplates()
 
@@ -141,85 +141,85 @@ Partial Public Class frmTicketEditor
         NudgeFrame.Enabled = True
 
         Select Case Val(tempTagArr(1))
-            Case tobject_barcode
+            Case objTypeBarCode
                 CurSelectedText.Text = "A Bar Code"
 
-            Case tobject_texttext
+            Case objTypeTextBox
                 CurSelectedText.Text = "A TextBox"
 
-            Case tobject_pkg_texttext
+            Case objTypePKGTextBox
                 CurSelectedText.Text = "A TextBox that will only appear on PKG tickets"
 
-            Case tobject_show
+            Case objTypeShowName
                 CurSelectedText.Text = "The Show Name"
 
-            Case tobject_performancedate
+            Case objTypePerformanceDate
                 CurSelectedText.Text = "The Performance Date"
 
-            Case tobject_seat
+            Case objTypeSeat
                 CurSelectedText.Text = "The Seat"
 
-            Case tobject_perftime
+            Case objTypePerformanceTime
                 CurSelectedText.Text = "The Performance Time"
 
-            Case tobject_aisleind
+            Case objTypeAisleIndicator
                 CurSelectedText.Text = "The Aisle Indicator"
 
-            Case tobject_theatersection
+            Case objTypeTheaterSection
                 CurSelectedText.Text = "Seat's Theater Section"
 
-            Case tobject_ticketprice
+            Case objTypeTicketAmount
                 CurSelectedText.Text = "The Ticket Price"
 
-            Case tobject_pkg_ticketprice
+            Case objTypePKGAllocAmt
                 CurSelectedText.Text = "The Allocated Ticket Price"
 
-            Case tobject_buyername
+            Case objTypeCustName
                 CurSelectedText.Text = "Customer Name"
 
-            Case tobject_addrline1
+            Case objTypeCustAddr1
                 CurSelectedText.Text = "Customer AddrLine1"
 
-            Case tobject_addrline2
+            Case objTypeCustAddr2
                 CurSelectedText.Text = "Customer AddrLine2"
 
-            Case tobject_cityandstate
+            Case objTypeCustCityState
                 CurSelectedText.Text = "Customer City, " & STATEStr
 
-            Case tobject_zip
+            Case objTypeCustZip
                 CurSelectedText.Text = "Customer " & ZIPPOSTALStr
 
-            Case tobject_cardnumber
+            Case objTypeCardNumber
                 CurSelectedText.Text = "Credit Card Number"
 
-            Case tobject_freetext
+            Case objTypeThisIsYourReceipt
                 CurSelectedText.Text = "This Is Your Receipt"
 
-            Case tobject_pricemodeldesc
+            Case objTypePrModelDesc
                 CurSelectedText.Text = "Price Model Desc."
 
-            Case tobject_pricecodedesc
+            Case objTypePrCatDesc
                 CurSelectedText.Text = "Price Code Desc."
 
-            Case tobject_perfdatefromdate
+            Case objTypePerfDateShort
                 CurSelectedText.Text = "Performance Date as mm/dd/yy"
 
-            Case tobject_showspecificfield1
+            Case objTypeSFT1
                 CurSelectedText.Text = "Show Specific Field 1"
 
-            Case tobject_showspecificfield2
+            Case objTypeSFT2
                 CurSelectedText.Text = "Show Specific Field 2"
 
-            Case tobject_showspecificfield3
+            Case objTypeSFT3
                 CurSelectedText.Text = "Show Specific Field 3"
 
-            Case tobject_showspecificfield4
+            Case objTypeSFT4
                 CurSelectedText.Text = "Show Specific Field 4"
 
-            Case tobject_custlastonly
+            Case objTypeLastNameOnly
                 CurSelectedText.Text = "Customers Last Name Only"
 
-            Case tobject_service_charge
+            Case objTypeServiceCharge
                 CurSelectedText.Text = "Service Charge Per Ticket"
 
 
@@ -299,7 +299,7 @@ Partial Public Class frmTicketEditor
         sarr = sstr.Split("|")
         ' The logo is not a TextBox. It uses PictureBox1 and is marked by an index of -2, and it
         ' is taken out of the list so only one can be added.
-        If CDbl(sarr(1)) = tobject_image Then
+        If CDbl(sarr(1)) = objTypeImage Then
             grpIMAGE.Visible = True
             PictureBox1.Visible = True
             PictureBox1.Left = 10
@@ -332,85 +332,85 @@ Partial Public Class frmTicketEditor
             Me.ResumeLayout(False)
 
             Select Case sarr(1)
-                Case tobject_barcode
+                Case objTypeBarCode
                     tbtext = "---BAR CODE---"
 
-                Case tobject_texttext
+                Case objTypeTextBox
                     tbtext = "Your Text Here"
 
-                Case tobject_pkg_texttext
+                Case objTypePKGTextBox
                     tbtext = "Your Text Here"
 
-                Case tobject_show
+                Case objTypeShowName
                     tbtext = "This Shows Name"
 
-                Case tobject_performancedate
+                Case objTypePerformanceDate
                     tbtext = "Sunday, September 24, 2004"
 
-                Case tobject_seat
+                Case objTypeSeat
                     tbtext = "AA 101"
 
-                Case tobject_perftime
+                Case objTypePerformanceTime
                     tbtext = "8:00PM"
 
-                Case tobject_ticketprice
+                Case objTypeTicketAmount
                     tbtext = "$$$.$$"
 
-                Case tobject_pkg_ticketprice
+                Case objTypePKGAllocAmt
                     tbtext = "$PKG.$$"
 
-                Case tobject_aisleind
+                Case objTypeAisleIndicator
                     tbtext = "D"
 
-                Case tobject_theatersection
+                Case objTypeTheaterSection
                     tbtext = "Right Rear"
 
-                Case tobject_buyername
+                Case objTypeCustName
                     tbtext = "TheCustomer HisName"
 
-                Case tobject_addrline1
+                Case objTypeCustAddr1
                     tbtext = "Addr Line1"
 
-                Case tobject_addrline2
+                Case objTypeCustAddr2
                     tbtext = "Addr Line2"
 
-                Case tobject_cityandstate
+                Case objTypeCustCityState
                     tbtext = "TheCity and The" & STATEStr
 
-                Case tobject_zip
+                Case objTypeCustZip
                     tbtext = ZIPPOSTALStr & " code"
 
-                Case tobject_cardnumber
+                Case objTypeCardNumber
                     tbtext = "xxxx xxxx xxxx 1234"
 
-                Case tobject_freetext
+                Case objTypeThisIsYourReceipt
                     tbtext = "This Is Your Receipt"
 
-                Case tobject_pricemodeldesc
+                Case objTypePrModelDesc
                     tbtext = "Front Orchestra"
 
-                Case tobject_pricecodedesc
+                Case objTypePrCatDesc
                     tbtext = "Full Price"
 
-                Case tobject_perfdatefromdate
+                Case objTypePerfDateShort
                     tbtext = "mm/dd/yy"
 
-                Case tobject_showspecificfield1
+                Case objTypeSFT1
                     tbtext = "ShowField 1"
 
-                Case tobject_showspecificfield2
+                Case objTypeSFT2
                     tbtext = "ShowField 2"
 
-                Case tobject_showspecificfield3
+                Case objTypeSFT3
                     tbtext = "ShowField 3"
 
-                Case tobject_showspecificfield4
+                Case objTypeSFT4
                     tbtext = "ShowField 4"
 
-                Case tobject_custlastonly
+                Case objTypeLastNameOnly
                     tbtext = "CustLastName"
 
-                Case tobject_service_charge
+                Case objTypeServiceCharge
                     tbtext = "Service charge / ticket"
 
             End Select
@@ -480,7 +480,7 @@ Partial Public Class frmTicketEditor
 
         ' Deleting the logo puts an "Image" entry back in the list so it can be added again.
         If theSelectedObjectIndex = -2 Then 'IMAGE
-            TicketObjList.Items.Add("Image" & Space(100) & "|" & tobject_image)
+            TicketObjList.Items.Add("Image" & Space(100) & "|" & objTypeImage)
             PictureBox1.Image = Nothing
             PictureBox1.Visible = False
             grpIMAGE.Visible = False

@@ -27,7 +27,7 @@ Partial Public Class frmTicketEditor
             ' If the image was on the design, it goes back into the object list so it can be
             ' placed again. The 100 spaces push the bar and type code far to the right of the
             ' name.
-            TicketObjList.Items.Add("Image" & Space(100) & "|" & CStr(e_TicketObjType.IMAGE))
+            TicketObjList.Items.Add("Image" & Space(100) & "|" & CStr(objTypeImage))
             PictureBox1.Image = Nothing
             PictureBox1.Visible = False
         End If
