@@ -56,7 +56,7 @@ Public Class frmAssignPR
 
         For theIndex As Integer = 1 To 9
             PrLegendImg(theIndex) = New PictureBox
-            PrLegendImg(theIndex).Image = Image.FromFile(Application.StartupPath & "\A" & theIndex & ".bmp")
+            PrLegendImg(theIndex).Image = Image.FromFile(IO.Path.Combine(Application.StartupPath, "A" & theIndex & ".bmp"))
             PrLegendImg(theIndex).Size = PBL.Size
             PrLegendImg(theIndex).Top = PBL.Top
             ' Legend icons sit 16 pixels apart, starting at PBL. For example, icon 3 is at
