@@ -542,7 +542,13 @@ Module DorteViaMODULE
         Dim AllegroProcess As New Process
         AllegroProcess.StartInfo.UseShellExecute = True
         Try
-            System.Diagnostics.Process.Start(DocName)
+            ' Mono on Linux does not hand a document to its application, so there the desktop's
+            ' xdg-open is asked to open it.
+            If Path.DirectorySeparatorChar = "/"c Then
+                System.Diagnostics.Process.Start("xdg-open", """" & DocName.Replace("\", "/") & """")
+            Else
+                System.Diagnostics.Process.Start(DocName)
+            End If
         Catch ex As Exception
             MsgBox("There was an error trying to launch the file: " & DocName & vbCrLf & vbCrLf & "Error was: " & ex.Message, MsgBoxStyle.Exclamation, "Sorry")
         End Try

@@ -137,6 +137,7 @@ Public Class frmLoginAdmin
         frmMain.Form.mnuLogin.Text = "LogOut!"
         Cursor = Cursors.Default
         Refresh()
+        Me.Close()
         Me.Dispose()
 
     End Sub
@@ -145,6 +146,7 @@ Public Class frmLoginAdmin
         'abort
         glbLoginName = "" 'clear previous entries
         ' Clears the name so a cancelled dialog leaves nobody signed in.
+        Me.Close()
         Me.Dispose()
     End Sub
 

@@ -171,7 +171,7 @@ Public Class frmMain
         pjName = pjName + ".mdb"
         ' File.Copy without the overwrite flag throws if Projects already holds a file of this
         ' name, so an existing project database is never replaced here.
-        System.IO.File.Copy(driveMap & "\MT_Dbases\MT_Project.mdb", driveMap & "\Projects\" & pjName)
+        System.IO.File.Copy(driveMap & "\MT_DBases\MT_Project.mdb", driveMap & "\Projects\" & pjName)
 
         ' If this fails, the copied .mdb stays in Projects and thisProject already holds the new
         ' name, while the menus below stay as they were.

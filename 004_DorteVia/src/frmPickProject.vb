@@ -18,7 +18,7 @@ Public Class frmPickProject
 
         tempArray = System.IO.Directory.GetFiles(DorteViaMODULE.driveMap & "\Projects\", "*.mdb")
         For i = 0 To UBound(tempArray)
-            number = tempArray(i).LastIndexOf("\")
+            number = tempArray(i).LastIndexOfAny("\/".ToCharArray())
             tempArray(i) = tempArray(i).Substring(number + 1)
             ' This drops the last four characters, the ".mdb", so a file ending "\Spring.mdb" is
             ' listed as "Spring".
@@ -33,6 +33,7 @@ Public Class frmPickProject
 
     Private Sub CancelButn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelButn.Click
 
+        Me.Close()
         Me.Dispose()
 
     End Sub
@@ -59,13 +60,14 @@ Public Class frmPickProject
             If theDBClass.DBErrorString = "" Then
                 frmMain.Form.mnuNewProject.Enabled = True
                 frmMain.Form.mnuEditPlan.Enabled = True
-                theSeatPlanTbl.Clear()
-                theSeatPlanTbl.Dispose()
+                theSeatPlanTbl?.Clear()
+                theSeatPlanTbl?.Dispose()
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
 
+        Me.Close()
         Me.Dispose()
 
     End Sub

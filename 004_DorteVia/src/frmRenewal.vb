@@ -157,6 +157,7 @@ Public Class frmRenewal
                         "Key Change")
                 End If
                 ' The form closes even when the update failed.
+                Me.Close()
                 Me.Dispose()
                 Exit Sub
             End If
@@ -182,11 +183,13 @@ Public Class frmRenewal
                         MsgBoxStyle.Critical, _
                         "Key Change")
                 End If
+                Me.Close()
                 Me.Dispose()
                 Exit Sub
             End If
         End If
 
+        Me.Close()
         Me.Dispose()
 
     End Sub
@@ -254,6 +257,7 @@ Public Class frmRenewal
                 "Key Change")
         End If
         ' The form closes whether or not the update succeeded.
+        Me.Close()
         Me.Dispose()
 
     End Sub

@@ -31,6 +31,9 @@ Public Class FrmSplash
         ' Controls the splash screen exit
         Timer1.Enabled = False
 
+        ' Close ends ShowDialog; a modal form that is only disposed leaves its owner disabled
+        ' under Mono.
+        Me.Close()
         Me.Dispose()
         Return
     End Sub
