@@ -18,7 +18,7 @@ Public Class DorteViaData
         ' Init reads ApplicationBase & "DorteVia.config"; under the test runner that base has no trailing separator.
         Dim config As New ConfigFile
         Dim readByInit = AppDomain.CurrentDomain.SetupInformation.ApplicationBase & "DorteVia.config"
-        File.Copy(Path.Combine(built, "DorteVia.config"), readByInit, True)
+        File.WriteAllText(readByInit, File.ReadAllText(Path.Combine(built, "DorteVia.config")))
         config.OpenConfig(readByInit)
         Dim builtData = config.appSettingsCollection("driveMap").Value
         For Each setting In config.appSettingsCollection.ToList()
