@@ -19,18 +19,34 @@ Namespace Global.System.Data.OleDb
         End Sub
 
         Public Function Fill(ByVal dataSet As DataSet, ByVal srcTable As String) As Integer
-            Using command = SelectCommand.ForSqlite(), adapter As New SqliteDataAdapter(command)
-                Return adapter.Fill(dataSet, srcTable)
-            End Using
+            Return WithConnection(Function(adapter) adapter.Fill(dataSet, srcTable))
         End Function
 
         ''' <summary>Writes the table's changed rows, in one transaction, through the builder's commands.</summary>
         Public Function Update(ByVal dataSet As DataSet, ByVal srcTable As String) As Integer
             If Builder Is Nothing Then Throw New InvalidOperationException("Update requires a valid InsertCommand when passed DataRow collection with new rows.")
-            Using command = SelectCommand.ForSqlite(), adapter As New SqliteDataAdapter(command), commands As New SqliteCommandBuilder(adapter), transaction = SelectCommand.Connection.Sqlite.BeginTransaction()
-                Update = adapter.Update(dataSet, srcTable)
-                transaction.Commit()
-            End Using
+            Return WithConnection(
+                Function(adapter)
+                    Using commands As New SqliteCommandBuilder(adapter), transaction = SelectCommand.Connection.Sqlite.BeginTransaction()
+                        Dim rows = adapter.Update(dataSet, srcTable)
+                        transaction.Commit()
+                        Return rows
+                    End Using
+                End Function)
+        End Function
+
+        ''' <summary>As ADO.NET adapters do, opens a closed connection for the work and closes it after.</summary>
+        Private Function WithConnection(ByVal work As Func(Of SqliteDataAdapter, Integer)) As Integer
+            Dim connection = SelectCommand.Connection
+            Dim wasClosed = connection.State <> ConnectionState.Open
+            If wasClosed Then connection.Open()
+            Try
+                Using command = SelectCommand.ForSqlite(), adapter As New SqliteDataAdapter(command)
+                    Return work(adapter)
+                End Using
+            Finally
+                If wasClosed Then connection.Close()
+            End Try
         End Function
 
         Public Sub Dispose() Implements IDisposable.Dispose
