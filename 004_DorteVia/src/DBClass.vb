@@ -78,7 +78,7 @@ Public Class DBClass
             Exit Function
         End If
         CustomerAdapter.SelectCommand = New OleDb.OleDbCommand("SELECT * FROM ZALVINIA_Users WHERE UCase$(Username) = ?", CustomerDBConn)
-        CustomerAdapter.SelectCommand.Parameters.AddWithValue("?", UCase(hisName) & " ")
+        CustomerAdapter.SelectCommand.Parameters.AddWithValue("?", UCase(hisName))
         CustomerDataset = New DataSet
         Try
             CustomerAdapter.Fill(CustomerDataset, "aTable")
@@ -93,7 +93,7 @@ Public Class DBClass
         End If
         Dim tempstring As String
         tempstring = CustomerDataset.Tables(0).Rows(0).Item("Password")
-        If myCypher.DecryptString(tempstring, "CYPHER_KEY_PLACEHOLDER", "12345678") = thePassword Then
+        If myCypher.DecryptString(tempstring, "ENCRYPT_KEY_PLACEHOLDER", "ENCRYPT_SALT_PLACEHOLDER") = thePassword Then
             decodePassword = True
             If CustomerDataset.Tables(0).Rows(0).Item("Level") = "ADMIN" Then
                 LoginLevel = 1
