@@ -19,6 +19,7 @@ Public Class frmArchive
 
         ' The main menu item is re-enabled before the form is disposed, since this form replaces
         ' closing through a control box.
+        Me.Close()
         Me.Dispose()
 
     End Sub
@@ -120,7 +121,7 @@ Public Class frmArchive
         ' Despite its name, this holds the source file name with its leading backslash, e.g.
         ' "C:\ZALVINIA\Projects\Spring.mdb" gives "\Spring.mdb", which is appended to the destination
         ' folder.
-        Dim Extension As String = SrcText.Text.Substring(SrcText.Text.LastIndexOf("\"))
+        Dim Extension As String = SrcText.Text.Substring(SrcText.Text.LastIndexOfAny("\/".ToCharArray()))
         doStr &= Extension
 
         If System.IO.File.Exists(doStr) Then
@@ -423,7 +424,7 @@ Public Class frmArchive
             ActivityLog("SOURCE Project File: " & Stext.Text)
 
             'enforce Projects subfolder...
-            If Stext.Text.ToUpper.IndexOf(driveMap.ToUpper & "\PROJECTS") = -1 Then
+            If Stext.Text.ToUpper.Replace("/", "\").IndexOf(driveMap.ToUpper.Replace("/", "\") & "\PROJECTS") = -1 Then
                 ' The test above looks for driveMap\PROJECTS anywhere in the path, ignoring case,
                 ' so subfolders of Projects also pass.
                 MsgBox("You may only archive shows out of the " & driveMap & "\Projects folder.", MsgBoxStyle.Critical, "Sorry")
@@ -436,7 +437,7 @@ Public Class frmArchive
             Dim thedataset As DataSet
 
             'get Outerpath
-            theOuterPath = Stext.Text.Substring(Stext.Text.LastIndexOf("\") + 1)
+            theOuterPath = Stext.Text.Substring(Stext.Text.LastIndexOfAny("\/".ToCharArray()) + 1)
 
             'get shows from this project
             ShowList.Items.Clear()
@@ -590,7 +591,7 @@ Public Class frmArchive
         ActivityLog("Checking PKG/Subscription status...")
 
         'get outerpath
-        theOuterPath = Stext.Text.Substring(Stext.Text.LastIndexOf("\") + 1)
+        theOuterPath = Stext.Text.Substring(Stext.Text.LastIndexOfAny("\/".ToCharArray()) + 1)
         theInnerPath = "\Projects\" & theOuterPath
 
         ' A single quote in the show name is doubled so the string literal stays closed, e.g.
@@ -983,7 +984,7 @@ archive_finished:
         OpenFileDialog1.Title = "Source Database Filename..."
         OpenFileDialog1.FileName = ""
         OpenFileDialog1.Filter = "ZALVINIA Files (*.mdb)|*.mdb"
-        OpenFileDialog1.InitialDirectory = driveMap & "\MT_Dbases"
+        OpenFileDialog1.InitialDirectory = driveMap & "\MT_DBases"
         OpenFileDialog1.ShowDialog()
 
         'put the filename path into the text box
@@ -1032,7 +1033,7 @@ archive_finished:
         Dim doStr As String = txtMDBDest.Text
         ' Same derivation as in the project tab: "\<filename>.mdb" is appended to the chosen
         ' folder.
-        Dim Extension As String = txtMDBSrc.Text.Substring(txtMDBSrc.Text.LastIndexOf("\"))
+        Dim Extension As String = txtMDBSrc.Text.Substring(txtMDBSrc.Text.LastIndexOfAny("\/".ToCharArray()))
         doStr &= Extension
 
         If System.IO.File.Exists(doStr) Then

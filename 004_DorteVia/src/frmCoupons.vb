@@ -19,6 +19,7 @@ Partial Public Class frmCoupons
     Private Sub Exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitButn.Click
         ' The menu item is re-enabled before the form disposes itself, so it can be opened again.
         frmMain.Form.MenuItem1.Enabled = True
+        Me.Close()
         Me.Dispose()
     End Sub
 

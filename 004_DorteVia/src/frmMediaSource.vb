@@ -175,7 +175,7 @@ TryAgain:
                 MsgBox("This does not appear to be a Project Database file... Please try again.", MsgBoxStyle.Critical, "Sorry")
                 ' This loops back to the dialog until the user cancels or picks a valid file.
                 GoTo TryAgain
-            ElseIf OpenFileDialog1.FileName.IndexOf(driveMap & "\Projects") = -1 Then 'if this project isn't in the ZALVINIA\Projects folder
+            ElseIf OpenFileDialog1.FileName.Replace("/", "\").IndexOf(driveMap.Replace("/", "\") & "\Projects") = -1 Then 'if this project isn't in the ZALVINIA\Projects folder
                 MsgBox("The project must be selected from the ZALVINIA \Projects Folder... Please try again.", MsgBoxStyle.Critical, "Sorry")
                 GoTo TryAgain
             End If
@@ -183,7 +183,7 @@ TryAgain:
 
         'retrieve the project's media source records
         Dim Dset As New DataSet
-        Dim fle As String = OpenFileDialog1.FileName
+        Dim fle As String = OpenFileDialog1.FileName.Replace("/", "\")
         ' This keeps the path from "Projects" on. For example "P:\Projects\Alpha\alpha.mdb"
         ' becomes "Projects\Alpha\alpha.mdb".
         fle = fle.Substring(fle.LastIndexOf("\Projects") + 1)

@@ -100,6 +100,7 @@ Public Class frmRemoveHolds
     Private Sub CancelButn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelButn.Click
         ' Re-enables the main menu item before closing.
         frmMain.Form.MenuItem1.Enabled = True
+        Me.Close()
         Me.Dispose()
     End Sub
 
@@ -132,6 +133,7 @@ Public Class frmRemoveHolds
             MsgBox("The seats were cleared.", MsgBoxStyle.Information, "Action Complete")
         End If
         frmMain.Form.MenuItem1.Enabled = True
+        Me.Close()
         Me.Dispose()
     End Sub
 End Class

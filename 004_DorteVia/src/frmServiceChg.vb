@@ -1,6 +1,7 @@
 Public Class frmServiceChg
 
     Private Sub CancelButn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelButn.Click
+        Me.Close()
         Me.Dispose()
     End Sub
 
@@ -247,6 +248,7 @@ Public Class frmServiceChg
                      "Set as Default?")
 
         If Res = MsgBoxResult.Yes Then
+            theDBClass.doMTProjectExecute("DELETE * FROM [ServiceCharges]")
             For I = 0 To List1.Items.Count - 1
                 T = List1.Items(I).substring(0, 19).trim
                 If List1.Items(I).IndexOf(theDBClass.GetCurrencySymbol) <> -1 Then
@@ -276,6 +278,7 @@ Public Class frmServiceChg
 
             Next
         End If
+        Me.Close()
         Me.Dispose()
     End Sub
 

@@ -50,6 +50,7 @@ Public Class frmUPL
 
     Private Sub ExitButn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitButn.Click
         ' The form has no control box, so this button is its only close path.
+        Me.Close()
         Me.Dispose()
     End Sub
 

@@ -5,6 +5,7 @@ Public Class frmVerisign
     ''' ControlBox is off, so Cancel and a successful save are the only ways out.
     ''' </summary>
     Private Sub CancelButn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelButn.Click
+        Me.Close()
         Me.Dispose()
     End Sub
 
@@ -44,6 +45,7 @@ Public Class frmVerisign
 
         If theDBClass.DBErrorString = "" Then
             MsgBox("Your Credit Card Authorization info has been updated and will take effect on next credit card sale.", MsgBoxStyle.Information, "Verisign Info Updated")
+            Me.Close()
             Me.Dispose()
         Else
             MsgBox("There was an error trying to update the Credit Card Authorization info into the database... : " & theDBClass.DBErrorString, MsgBoxStyle.Critical, "Sorry")
