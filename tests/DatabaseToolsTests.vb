@@ -295,13 +295,13 @@ Public Class DatabaseToolsTests
         Dim arc As New frmArchive()
         arc.Show()
         arc.RB4.Checked = True
-        For Each tab In {(0, arc.SrcProjectButn, arc.Button2, arc.Button3, NewFolder("Copies"), "Project database copied..."),
+        For Each page In {(0, arc.SrcProjectButn, arc.Button2, arc.Button3, NewFolder("Copies"), "Project database copied..."),
                          (3, arc.SrcMDBButn, arc.Button12, arc.Button11, NewFolder("Moved"), "Database moved...")}
-            arc.TabControl1.SelectedIndex = tab.Item1
-            Dialogs.Run(Sub() tab.Item2.PerformClick(), project)
-            Dialogs.Run(Sub() tab.Item3.PerformClick(), tab.Item5)
-            Assert.Equal(("Archive Complete", tab.Item6), Dialogs.Run(Sub() tab.Item4.PerformClick()).Single())
-            Assert.True(File.Exists(Path.Combine(tab.Item5, "Spring.mdb")))
+            arc.TabControl1.SelectedIndex = page.Item1
+            Dialogs.Run(Sub() page.Item2.PerformClick(), project)
+            Dialogs.Run(Sub() page.Item3.PerformClick(), page.Item5)
+            Assert.Equal(("Archive Complete", page.Item6), Dialogs.Run(Sub() page.Item4.PerformClick()).Single())
+            Assert.True(File.Exists(Path.Combine(page.Item5, "Spring.mdb")))
         Next
         Assert.False(File.Exists(project))
         arc.ExitButn.PerformClick()
