@@ -43,7 +43,7 @@ Public Class frmCustHistoryA
         'GO THRU ALL PROJECTS FOR THAT CUSTOMER ID
         Dim strItems() As String = System.IO.Directory.GetFiles(driveMap & "\Projects\", "*.mdb")
         For I = 0 To UBound(strItems)
-            TStr = strItems(I).Substring(strItems(I).LastIndexOf("\"))
+            TStr = strItems(I).Substring(strItems(I).LastIndexOfAny("\/".ToCharArray()))
 
             'IGNORE ARCHIVE FILES
             If TStr.LastIndexOf("_ARC") = -1 Then
@@ -157,6 +157,7 @@ Public Class frmCustHistoryA
     End Sub
 
     Private Sub EXITButn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EXITButn.Click
+        Me.Close()
         Dispose()
     End Sub
 

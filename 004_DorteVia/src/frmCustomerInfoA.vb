@@ -42,14 +42,14 @@ Public Class frmCustomerInfoA
             Directory.CreateDirectory(driveMap & "\Projects\DUPEBackup")
         End If
         Try
-            File.Copy(driveMap & "\MT_Dbases\Customer.mdb", driveMap & "\Projects\DUPEBackup\Customer.mdb", True)
+            File.Copy(driveMap & "\MT_DBases\Customer.mdb", driveMap & "\Projects\DUPEBackup\Customer.mdb", True)
         Catch ex As Exception
         End Try
         DBFileS = Directory.GetFiles(driveMap & "\Projects\", "*.mdb")
         For Cnt = 0 To UBound(DBFileS)
-            ' The name keeps its leading backslash, so it can be appended directly to the
+            ' The name keeps its leading separator, so it can be appended directly to the
             ' DUPEBackup folder path, e.g. "\Show1.mdb".
-            TheDBFname = DBFileS(Cnt).Substring(DBFileS(Cnt).LastIndexOf("\"))
+            TheDBFname = DBFileS(Cnt).Substring(DBFileS(Cnt).LastIndexOfAny("\/".ToCharArray()))
             ' Files whose names contain "_ARC" are skipped here, in the delete check and in the
             ' combine.
             If TheDBFname.LastIndexOf("_ARC") = -1 Then

@@ -711,6 +711,7 @@ getNextRow:
 
     Private Sub ExitButn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitButn.Click
         ' Disposing the form closes it and releases the ViewPro1 control with it.
+        Me.Close()
         Me.Dispose()
     End Sub
 
