@@ -135,23 +135,26 @@ Public Class CustomerTests
     <Fact>
     Public Sub CombineMergesTheSelectedDuplicatesIntoTheTopOneAndMovesTheirSales()
         Dim top = AddCustomer("'KOWAL', 'JAN', '7 OAK ST', '', 'jan@example.com', NULL, NULL")
-        Dim other = AddCustomer("'KOWALS', 'J', '7 OAK STREET', '555-000-1111', '', NULL, NULL")
+        Dim other = AddCustomer("'KOWALS', 'J', '7 OAK STREET', '', '', NULL, NULL")
+        Dim third = AddCustomer("'KOWALZ', 'K', '7 OAK', '555-000-1111', '', NULL, NULL")
         AddCustomer("'KOWX', 'A', '7 OAK ST', '', '', NULL, NULL")
         AddCustomer("'KOWXY', 'B', '7 OAK ST', '', '', NULL, NULL")
         AddSale("Spring", other, "K2", "3/1/2026", "SOLD")
+        AddSale("Spring", third, "K3", "3/1/2026", "SOLD")
         Dim dupes = OpenDupes("KOW")
-        Assert.Equal({"KOWAL, JAN", "KOWALS, J", "KOWX, A", "KOWXY, B"}, Names(dupes.List2))
+        Assert.Equal({"KOWAL, JAN", "KOWALS, J", "KOWALZ, K", "KOWX, A", "KOWXY, B"}, Names(dupes.List2))
 
         dupes.List2.SelectedIndex = 0
         Assert.Equal(("Sorry", "Please select at least two customer's records to combine..."), Dialogs.Run(Sub() dupes.CombineButn.PerformClick(), "OK")(1))
-        dupes.List2.SetSelected(2, True)
+        dupes.List2.SetSelected(3, True)
         Assert.Equal(("Sorry", "The selections must have similar last names..."), Dialogs.Run(Sub() dupes.CombineButn.PerformClick(), "OK")(1))
-        dupes.List2.SetSelected(2, False)
+        dupes.List2.SetSelected(3, False)
         dupes.List2.SetSelected(1, True)
+        dupes.List2.SetSelected(2, True)
         Assert.Equal(("OK!", "The duplicates you've selected have been combined."), Dialogs.Run(Sub() dupes.CombineButn.PerformClick(), "OK")(1))
 
-        Assert.Equal(top, CInt(theDBClass.getGlbDataset("Projects\Spring.mdb", "SELECT CustomerID FROM Financials WHERE Seat='K2'").Tables(0).Rows(0)(0)))
-        Assert.True(Customer(other)("Deleted"))
+        Assert.Equal({top, top}, theDBClass.getGlbDataset("Projects\Spring.mdb", "SELECT CustomerID FROM Financials WHERE Seat LIKE 'K%'").Tables(0).Rows.Cast(Of DataRow).Select(Function(row) CInt(row(0))))
+        Assert.True(Customer(other)("Deleted") AndAlso Customer(third)("Deleted"))
         Assert.Equal({"555-000-1111", "jan@example.com"}, {Customer(top)("Telephone"), Customer(top)("Email")})
         Assert.Equal({"KOWAL, JAN", "KOWX, A", "KOWXY, B"}, Names(dupes.List1))
         dupes.ExitButn.PerformClick()
@@ -220,6 +223,7 @@ Public Class CustomerTests
     <Fact>
     Public Sub CustomerDialogSearchesShowsUpdatesAndReturnsTheCustomer()
         Dim dana = AddCustomer("'DIALOG', 'DANA', '4 ELM ST', '555-123-4567', 'dana@example.com', NULL, NULL")
+        theDBClass.doCustomerExecute("UPDATE theCustomers SET MAddLine1='PO BOX 4', MZip='62701' WHERE CustomerID=" & dana)
         Dim dialog As New frmCustomerInfo()
         dialog.Show()
         dialog.SearchText.Text = "dialog"
@@ -230,6 +234,7 @@ Public Class CustomerTests
         Assert.Equal(("OK", "Customer Updated!"), Dialogs.Run(Sub() dialog.UpdateButn.PerformClick()).Single())
         Assert.Equal("555-777-8888", Customer(dana)("Telephone"))
         Assert.True(Customer(dana)("Group2Chk"))
+        Assert.Equal({"PO BOX 4", "62701"}, {Customer(dana)("MAddLine1"), Customer(dana)("MZip")})
 
         Assert.Equal("Missing Customer Information!", Dialogs.Run(Sub() dialog.OKButn.PerformClick(), "No").Single().Caption)
         Assert.False(dialog.IsDisposed)

@@ -621,7 +621,7 @@ Public Class frmCustomerInfoA
         If Not theData Is Nothing Then
             If theData.Tables(0).Rows.Count <> 0 Then
                 For Cnt = 0 To theData.Tables(0).Rows.Count - 1
-                    WhereMemo = WhereMemo & IIf(theData.Tables(0).Rows(0).Item("memoData") Is DBNull.Value, "", vbCrLf & theData.Tables(0).Rows(0).Item("memoData"))
+                    WhereMemo = WhereMemo & IIf(theData.Tables(0).Rows(Cnt).Item("memoData") Is DBNull.Value, "", vbCrLf & theData.Tables(0).Rows(Cnt).Item("memoData"))
                     WhereMemo = WhereMemo.Replace("'", "")
 
                     ' Each flag is OR-ed with the first returned duplicate row, so a flag already
@@ -637,11 +637,11 @@ Public Class frmCustomerInfoA
 
                     ' Phone, email and card fields are taken from the duplicate data only when the
                     ' survivor's value is empty.
-                    If WhereTel = "" Then WhereTel = IIf(theData.Tables(0).Rows(0).Item("Telephone") Is DBNull.Value, "", theData.Tables(0).Rows(0).Item("Telephone"))
-                    If WhereWorkP = "" Then WhereWorkP = IIf(theData.Tables(0).Rows(0).Item("Workphone") Is DBNull.Value, "", theData.Tables(0).Rows(0).Item("Workphone"))
-                    If WhereEmail = "" Then WhereEmail = IIf(theData.Tables(0).Rows(0).Item("Email") Is DBNull.Value, "", theData.Tables(0).Rows(0).Item("Email"))
-                    If WhereCard = "" Then WhereCard = IIf(theData.Tables(0).Rows(0).Item("CreditCardNumber") Is DBNull.Value, "", theData.Tables(0).Rows(0).Item("CreditCardNumber"))
-                    If WhereFunding = "" Then WhereFunding = IIf(theData.Tables(0).Rows(0).Item("cardexpires") Is DBNull.Value, "", theData.Tables(0).Rows(0).Item("cardexpires"))
+                    If WhereTel = "" Then WhereTel = IIf(theData.Tables(0).Rows(Cnt).Item("Telephone") Is DBNull.Value, "", theData.Tables(0).Rows(Cnt).Item("Telephone"))
+                    If WhereWorkP = "" Then WhereWorkP = IIf(theData.Tables(0).Rows(Cnt).Item("Workphone") Is DBNull.Value, "", theData.Tables(0).Rows(Cnt).Item("Workphone"))
+                    If WhereEmail = "" Then WhereEmail = IIf(theData.Tables(0).Rows(Cnt).Item("Email") Is DBNull.Value, "", theData.Tables(0).Rows(Cnt).Item("Email"))
+                    If WhereCard = "" Then WhereCard = IIf(theData.Tables(0).Rows(Cnt).Item("CreditCardNumber") Is DBNull.Value, "", theData.Tables(0).Rows(Cnt).Item("CreditCardNumber"))
+                    If WhereFunding = "" Then WhereFunding = IIf(theData.Tables(0).Rows(Cnt).Item("cardexpires") Is DBNull.Value, "", theData.Tables(0).Rows(Cnt).Item("cardexpires"))
                 Next Cnt
             End If
         End If
