@@ -461,6 +461,7 @@ bypass:
             Else
                 PaintSeat(index, RsrvdImg)
             End If
+            ctlImage(index).Tag = "N" & ctlImage(index).Tag.Substring(1, 1)
             ListBox1.Items.RemoveAt(i)
         Next
         endPaint()
@@ -560,10 +561,10 @@ bypass:
             If ctlImage(ndex).Tag.Substring(0, 1) = "Y" Then
 
                 ctlImage(ndex).Tag = "N" & ctlImage(ndex).Tag.Substring(1, 1)
-                thisIs = CalcNextSeat(ctlImage(z).KnownAs)
+                thisIs = CalcNextSeat(ctlImage(z).KnownAs.Replace("$ADA$", "").Replace("$OBS$", ""))
                 z = ndex
 
-                ctlImage(z).KnownAs = (thisIs)
+                ctlImage(z).KnownAs = If(ctlImage(z).Tag.Substring(1, 1) = "3", "$ADA$", If(ctlImage(z).Tag.Substring(1, 1) = "8", "$OBS$", "")) & thisIs
                 ctlImage(z).CustomerID = -1
                 PaintSeat(z, Step4Img)
                 For yy = ListBox1.Items.Count - 1 To 0 Step -1

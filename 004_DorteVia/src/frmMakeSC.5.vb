@@ -20,6 +20,7 @@ Partial Public Class frmMakeSC
                     ignoreThis = True
                     SeatPlanList.SelectedIndex = OldSeatPlanListIndex
                     ignoreThis = False
+                    Exit Sub
                 End If
             End If
         End If
