@@ -114,7 +114,7 @@ Public Class SeatPlanTests
     End Sub
 
     <Fact>
-    Public Sub StepOneKeepsACentredSeatCountPerRowAndRevertRestoresARow()
+    Public Sub StepOneKeepsACentredSeatCountPerRowInTheChosenCapacityAndRevertRestoresARow()
         Dim plan = NewPlan()
         plan.NumbText.Text = "76"
         Assert.Equal("You have asked to create more seats than there are items in this row.", Dialogs.Run(Sub() plan.DoSeatsButn.PerformClick()).Single().Text)
@@ -126,6 +126,12 @@ Public Class SeatPlanTests
         plan.RowScroll.Value = 1
         plan.RevertButn.PerformClick()
         Assert.Equal(("R001C032", "Seating For: 2700"), (Seat(1, 32).KnownAs, plan.SeatsLbl.Text))
+        plan.TotCap.SelectedIndex = 1
+        Assert.True(plan.QuadButn2.Enabled And Not plan.QuadButn3.Enabled)
+        plan.QuadButn2.PerformClick()
+        plan.NumbText.Text = "0"
+        plan.DoSeatsButn.PerformClick()
+        Assert.Equal(("2", "$REMOVE$", "R038S001", "Seating For: 5325"), (plan.QLbl.Text, ctlImage(2775).KnownAs, ctlImage(2776).KnownAs, plan.SeatsLbl.Text))
         Dialogs.Run(Sub() plan.ExitButn.PerformClick(), "Yes")
     End Sub
 
