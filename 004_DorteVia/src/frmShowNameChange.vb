@@ -1,6 +1,7 @@
 Public Class frmShowNameChange
 
     Private Sub ExitButn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitButn.Click
+        Me.Close()
         Me.Dispose()
     End Sub
 

@@ -106,6 +106,7 @@ Partial Public Class frmShows
             ignoreThis = -1
             ShowList.SelectedIndex = 0
             ignoreThis = 0
+            ShowList_SelectedIndexChanged(sender, e)
             newStr2 = ShowList.Items.Item(0).ToString.Split("|")
             If (newStr2(1) = 1) Then
                 Frame2.Visible = True
@@ -172,6 +173,7 @@ Partial Public Class frmShows
         Else
             theDBClass.doProjectExecute("DELETE FROM theShows WHERE [theShows]='" & thisShowsName & "_0'")
         End If
+        ignoreThis = -1 ' Mono raises SelectedIndexChanged when the selected item is removed
         ShowList.Items.RemoveAt(ShowList.SelectedIndex)
         If (ShowList.Items.Count = 0) Then
             thisShowsName = ""
@@ -252,7 +254,7 @@ Partial Public Class frmShows
         newStr2 = newStr(0).Trim
 
         PerfDateMod.Text = Format(CDate(newStr2.Substring(3)), "MM/dd/yy")
-        newStr2 = Format(CDate(newStr2.Substring(3)), "hh:00 tt")
+        newStr2 = Format(CDate(newStr2.Substring(3)), "hh:mm tt")
         For i = 0 To PerfTimeMod.Items.Count - 1
             If (newStr2 = PerfTimeMod.Items(i)) Then Exit For
         Next

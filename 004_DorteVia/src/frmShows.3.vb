@@ -94,7 +94,7 @@ Partial Public Class frmShows
         End If
         thisShowsPlan = SeatPlanList.Text
         ' ---------------  IF ON ASSIGN PRICES ---------------------
-        Dim thisStr As String = ShowList.Text
+        Dim thisStr As String = AddNewShowtextBox.Text
         Dim theStr() As String
         theStr = thisStr.Split("|")
         If theStr(0).Trim.ToUpper = "SHOW" Then
