@@ -224,7 +224,6 @@ Public Class ShowsTests
         Click(assign.ImgMagnify)
         assign.PrModelList.SelectedIndex = 0
         assign.AssignBySelectionButn.PerformClick()
-        assign.TabControl1.SelectedIndex = 4
         Assert.StartsWith("You have not Saved Your Work", Dialogs.Run(Sub() assign.ExitButn.PerformClick(), "No").Single().Text)
         Assert.Equal(("Price Models Have Been Assigned!", "This Seating Chart Has Been Updated!"), Dialogs.Run(Sub() assign.SaveWorkButn.PerformClick()).Single())
         Assert.Equal({"2", "2", "2", "1", "3", "3", "3", "3"}, PriceModels("Lear_0"))
