@@ -52,6 +52,8 @@ Public Class ReadWriteConfigurationTests
 
     <Fact>
     Public Sub BrowseButtonOpensTheChosenFile()
+        ' Mono's dialog starts where the last one left off, which may be gone by now.
+        form.OFD.InitialDirectory = IO.Path.GetDirectoryName(path)
         Dim said = Dialogs.Run(Sub() form.Button1.PerformClick(), path)
         Assert.Equal("CMECF Utility Configuration Files...", said.Single().Caption)
         Assert.Equal(path, form.FileNameText.Text)
