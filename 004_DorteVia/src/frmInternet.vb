@@ -47,7 +47,7 @@ Public Class frmInternet
         For i2 = 0 To UBound(ProjFiles)
 
             theProj = ProjFiles(i2)
-            theProj = theProj.Substring(theProj.LastIndexOf("\") + 1)
+            theProj = theProj.Substring(theProj.LastIndexOfAny("\/".ToCharArray()) + 1)
             ' Project files with "_ARC" in the name are skipped.
             If theProj.LastIndexOf("_ARC") = -1 Then
 

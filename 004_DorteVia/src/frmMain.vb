@@ -509,6 +509,7 @@ Public Class frmMain
         End Try
 
         nextform.MdiParent = Me  ' makes it so bec. frm 1 is the main window
+        cameFromMenu = True
         PKG_or_NO = True
         nextform.Show()
 

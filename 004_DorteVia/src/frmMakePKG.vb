@@ -384,6 +384,7 @@ Public Class frmMakePKG
         theDBClass.doProjectExecute("DROP TABLE [PSC_" & PKGList.Text & "];")
         theDBClass.doProjectExecute("DROP TABLE [PrModelCategoryNames_" & PKGList.Text & "];")
 
+        HiddenList.Items.RemoveAt(PKGList.SelectedIndex)
         PKGList.Items.RemoveAt(PKGList.SelectedIndex)
         PKGList.Text = ""
 
@@ -436,6 +437,9 @@ Public Class frmMakePKG
         Next
 
         'the last seatplan added must match the current seatplan
+        ' The reference is the seat plan of the package's first listed show.
+        Dim firstShow As Integer = If(TheList.Items.Count = 0, -1, showList.FindString(TheList.Items(0).ToString.Split("~"c)(0).Trim & Space(200) & "|"))
+        If firstShow <> -1 Then theOrigPlanName = CStr(SeatPlanList.Items(firstShow))
         If Not SeatPlanList.SelectedItem = theOrigPlanName Then
             MsgBox("This show's SEAT PLAN does not match the first show added." & vbCrLf & vbCrLf & "You can not 'cross' seat plans!", MsgBoxStyle.Information, "Sorry")
             Exit Sub

@@ -103,7 +103,7 @@ Public Class frmPKGTextFile
         buildMessage = ""
 
         Dim thePackages2 As New System.Data.DataSet
-        thePackages2 = thePackages.Copy
+        thePackages2 = thePackages?.Copy
 
         ' AndAlso keeps Tables(0) from being read on a Nothing dataset. With no packages the
         ' message shows and the text box is cleared, because buildMessage is still empty.
@@ -111,8 +111,9 @@ Public Class frmPKGTextFile
 
             'So for EVERY PACKAGE record ID...
             For intTotal2 = 0 To thePackages2.Tables(0).Rows.Count - 1
-                ' The connection's data source path is written with its backslashes doubled.
-                buildMessage += "PROJ_NAME:" & theDBClass.ProjectDBConn.DataSource.Replace("\", "\\") & vbCrLf
+                ' The connection's data source path is listed with single backslashes, as the text box
+                ' shows them; saving doubles them.
+                buildMessage += "PROJ_NAME:" & theDBClass.ProjectDBConn.DataSource & vbCrLf
                 buildMessage += "PKG_NAME:" & thePackages2.Tables(0).Rows(intTotal2).Item("PackageName") & vbCrLf
                 buildMessage += "PKG_ID:" & thePackages2.Tables(0).Rows(intTotal2).Item("PackageID") & vbCrLf
                 Dim thePKGPRICE As New System.Data.DataSet

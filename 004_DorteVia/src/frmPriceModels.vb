@@ -226,7 +226,7 @@ Public Class frmPriceModels
 
             ' Packages default to the first entry.
             tmpStartIndex = 0
-            If Not frmMakePKG Is Nothing Then
+            If Not frmMakePKG.form Is Nothing Then
                 Dim tmpstr As String = frmMakePKG.form.PKGList.Text
                 SNameArr = tmpstr.Split(New [Char]() {"|"c})
                 SNameArr(0) = SNameArr(0).ToUpper.Trim
