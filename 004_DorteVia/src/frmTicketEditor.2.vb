@@ -307,7 +307,7 @@ Partial Public Class frmTicketEditor
             PictureBox1.Width = 100
             PictureBox1.Height = 100
 
-            TicketObjList.Items.RemoveAt(TicketObjList.Items.Count - 1)
+            TicketObjList.Items.RemoveAt(TicketObjList.SelectedIndex)
             theSelectedObjectIndex = -2 'FOR IMAGE!
 
         Else

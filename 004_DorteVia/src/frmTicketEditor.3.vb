@@ -18,8 +18,10 @@ Partial Public Class frmTicketEditor
         RetVal = MsgBox("This action will remove ALL OBJECTS from the design...", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "Are You Sure?")
         If RetVal = Windows.Forms.DialogResult.No Then Exit Sub
 
-        ' Removes every child control of the outline, so no placed object is left inside it.
-        TicketOutline.Controls.Clear()
+        ' Removes every placed object box from the form (slot 0, the placeholder, stays).
+        For i As Integer = 1 To theObjectCount
+            Me.Controls.Remove(aTextObject(i))
+        Next
         theSelectedObjectIndex = -1
 
         grpIMAGE.Visible = False

@@ -78,7 +78,7 @@ Partial Public Class frmTicketEditor
 		' On a query error or no dataset, dummy data is used. The message differs by whether a
 		' project is selected.
 		If theDBClass.DBErrorString <> "" OrElse theDS Is Nothing Then
-			If thisProject = "" Then
+			If thisProject = "NO OPEN PROJECT" Then
 				MsgBox("If you select a PROJECT from the main menu, " & _
 				 "info from a show using this ticket template can be used for some ticket data, dummy ticket data will be used for now...", MsgBoxStyle.Information, "Sorry")
 			Else

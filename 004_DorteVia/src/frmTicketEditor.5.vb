@@ -53,8 +53,9 @@ Partial Public Class frmTicketEditor
         End If
         'this is a mess here in VB.NET... do a copy which we will use when creating the tickets
         Dim NewSet As New DataSet
-        NewSet = theRecordSet.Copy
-        If NewSet.Tables(0).Rows.Count = 0 Then
+        ' A template with no objects gives no dataset at all.
+        If theRecordSet IsNot Nothing Then NewSet = theRecordSet.Copy
+        If NewSet.Tables.Count = 0 Then
             'no record
         Else
             For nn As Integer = 0 To NewSet.Tables(0).Rows.Count - 1
@@ -116,14 +117,14 @@ Partial Public Class frmTicketEditor
             Next
         End If
         Try
-            ' Index 23 holds the Image entry when one was appended below. On a shorter list the
-            ' call throws and is ignored. Together with the re-add, Image is offered only while
-            ' the loaded template has no image.
-            TicketObjList.Items.RemoveAt(23)
+            ' The LOGO or appended Image entry (type 24) is taken out wherever it stands; with none
+            ' the call throws and is ignored. Together with the re-add, Image is offered only
+            ' while the loaded template has no image.
+            TicketObjList.Items.Remove(TicketObjList.Items.Cast(Of String).Last(Function(s) s.EndsWith("|" & objTypeImage)))
         Catch ex As Exception
 
         End Try
-        If Not DoImage And TicketObjList.Items.Count = 23 Then
+        If Not DoImage And TicketObjList.Items.Count = 27 Then
             ' The type ID follows the last pipe, after the padded name.
             TicketObjList.Items.Add("Image" & Space(100) & "|" & 24)
         End If
