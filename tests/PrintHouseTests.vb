@@ -6,8 +6,9 @@ Public Class PrintHouseTests
 
     Private ReadOnly ph As frmPrintHouse
 
-    ''' <summary>A saved plan "Main": seats A1, A2 and $ADA$A3 in section Stalls (1); Balcony (2) has none.</summary>
+    ''' <summary>A saved plan "Main": seats A1, A2 and $ADA$A3 in section Stalls (1); Balcony (2) has none. DEFAULT has a logo, as doImageInsert stores it.</summary>
     Public Sub New()
+        theDBClass.doExecute("MT_DBases\Tickets.mdb", "INSERT INTO Tickets (TicketTemplateID, objTypeID, objLocationX, objLocationY, objSizeWidth, objSizeHeight, objObjectText) VALUES (1, 24, 0, 0, 100, 50, 'IMAGE')")
         For Each statement In {"INSERT INTO SeatPlans VALUES ('Main')", "INSERT INTO TheaterSections (SectionDesc) VALUES ('Stalls'), ('Balcony')",
                          "CREATE TABLE [SEAT_PLAN_Main] (KnownAs TEXT, SectionID INT)",
                          "INSERT INTO [SEAT_PLAN_Main] VALUES ('A1', 1), ('A2', 1), ('$ADA$A3', 1), ('$REMOVE$', 1)"}

@@ -83,13 +83,18 @@ namespace ViewProStandIn
             set { text = value; Draw("text", value); }
         }
 
-        /// <summary>Measures the text with the current font into ObjectWidth, in twips.</summary>
+        /// <summary>Measures the text with the current font into ObjectWidth, in twips; empty text is 0 wide whatever the font.</summary>
         public string CalcTextWidth
         {
             get { return measured; }
             set
             {
                 measured = value;
+                if (string.IsNullOrEmpty(value))
+                {
+                    ObjectWidth = 0;
+                    return;
+                }
                 using (Bitmap bitmap = new Bitmap(1, 1))
                 using (Graphics g = Graphics.FromImage(bitmap))
                 using (Font font = new Font(FontFamilyName(), FontSize, (FontBold ? FontStyle.Bold : 0) | (FontItalic ? FontStyle.Italic : 0)))

@@ -2,11 +2,12 @@
 CREATE TABLE TTemplateIDs (
   anID INTEGER PRIMARY KEY AUTOINCREMENT, TicketTemplateName TEXT COLLATE NOCASE,
   Width DOUBLE, Height DOUBLE, LeftMargin DOUBLE, TopMargin DOUBLE);
+-- An image row (doImageInsert) sets no font or justification: '' and 0, so printing reads it as empty text.
 CREATE TABLE Tickets (
   TicketTemplateID INT, objTypeID INT, objObjectText TEXT COLLATE NOCASE,
   objLocationX DOUBLE, objLocationY DOUBLE, objSizeWidth DOUBLE, objSizeHeight DOUBLE,
-  objFontFace TEXT COLLATE NOCASE, objFontBold BOOLEAN DEFAULT 0, objFontItalic BOOLEAN DEFAULT 0,
-  objFontSize SINGLE, objJustify INT, objImage BLOB);
+  objFontFace TEXT COLLATE NOCASE DEFAULT '', objFontBold BOOLEAN DEFAULT 0, objFontItalic BOOLEAN DEFAULT 0,
+  objFontSize SINGLE DEFAULT 0, objJustify INT DEFAULT 0, objImage BLOB);
 -- The two shipped templates, at list positions 0 and 1 (the editor refuses to delete them; frmShows
 -- leaves ENVELOPE TICKET out of a show's choices). Sizes and margins in inches; object positions and
 -- box sizes in twips from the ticket's top-left; objTypeID = DorteViaMODULE objType* (1 show name,
