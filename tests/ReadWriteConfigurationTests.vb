@@ -52,7 +52,7 @@ Public Class ReadWriteConfigurationTests
 
     <Fact>
     Public Sub BrowseButtonOpensTheChosenFile()
-        ' Mono's dialog otherwise starts in the folder it last showed, which another test's data may have left gone.
+        ' Mono's dialog starts where the last one left off, which may be gone by now.
         form.OFD.InitialDirectory = IO.Path.GetDirectoryName(path)
         Dim said = Dialogs.Run(Sub() form.Button1.PerformClick(), path)
         Assert.Equal("CMECF Utility Configuration Files...", said.Single().Caption)

@@ -42,14 +42,14 @@ Public Class frmCustomerInfoA
             Directory.CreateDirectory(driveMap & "\Projects\DUPEBackup")
         End If
         Try
-            File.Copy(driveMap & "\MT_Dbases\Customer.mdb", driveMap & "\Projects\DUPEBackup\Customer.mdb", True)
+            File.Copy(driveMap & "\MT_DBases\Customer.mdb", driveMap & "\Projects\DUPEBackup\Customer.mdb", True)
         Catch ex As Exception
         End Try
         DBFileS = Directory.GetFiles(driveMap & "\Projects\", "*.mdb")
         For Cnt = 0 To UBound(DBFileS)
-            ' The name keeps its leading backslash, so it can be appended directly to the
+            ' The name keeps its leading separator, so it can be appended directly to the
             ' DUPEBackup folder path, e.g. "\Show1.mdb".
-            TheDBFname = DBFileS(Cnt).Substring(DBFileS(Cnt).LastIndexOf("\"))
+            TheDBFname = DBFileS(Cnt).Substring(DBFileS(Cnt).LastIndexOfAny("\/".ToCharArray()))
             ' Files whose names contain "_ARC" are skipped here, in the delete check and in the
             ' combine.
             If TheDBFname.LastIndexOf("_ARC") = -1 Then
@@ -621,7 +621,7 @@ Public Class frmCustomerInfoA
         If Not theData Is Nothing Then
             If theData.Tables(0).Rows.Count <> 0 Then
                 For Cnt = 0 To theData.Tables(0).Rows.Count - 1
-                    WhereMemo = WhereMemo & IIf(theData.Tables(0).Rows(0).Item("memoData") Is DBNull.Value, "", vbCrLf & theData.Tables(0).Rows(0).Item("memoData"))
+                    WhereMemo = WhereMemo & IIf(theData.Tables(0).Rows(Cnt).Item("memoData") Is DBNull.Value, "", vbCrLf & theData.Tables(0).Rows(Cnt).Item("memoData"))
                     WhereMemo = WhereMemo.Replace("'", "")
 
                     ' Each flag is OR-ed with the first returned duplicate row, so a flag already
@@ -637,11 +637,11 @@ Public Class frmCustomerInfoA
 
                     ' Phone, email and card fields are taken from the duplicate data only when the
                     ' survivor's value is empty.
-                    If WhereTel = "" Then WhereTel = IIf(theData.Tables(0).Rows(0).Item("Telephone") Is DBNull.Value, "", theData.Tables(0).Rows(0).Item("Telephone"))
-                    If WhereWorkP = "" Then WhereWorkP = IIf(theData.Tables(0).Rows(0).Item("Workphone") Is DBNull.Value, "", theData.Tables(0).Rows(0).Item("Workphone"))
-                    If WhereEmail = "" Then WhereEmail = IIf(theData.Tables(0).Rows(0).Item("Email") Is DBNull.Value, "", theData.Tables(0).Rows(0).Item("Email"))
-                    If WhereCard = "" Then WhereCard = IIf(theData.Tables(0).Rows(0).Item("CreditCardNumber") Is DBNull.Value, "", theData.Tables(0).Rows(0).Item("CreditCardNumber"))
-                    If WhereFunding = "" Then WhereFunding = IIf(theData.Tables(0).Rows(0).Item("cardexpires") Is DBNull.Value, "", theData.Tables(0).Rows(0).Item("cardexpires"))
+                    If WhereTel = "" Then WhereTel = IIf(theData.Tables(0).Rows(Cnt).Item("Telephone") Is DBNull.Value, "", theData.Tables(0).Rows(Cnt).Item("Telephone"))
+                    If WhereWorkP = "" Then WhereWorkP = IIf(theData.Tables(0).Rows(Cnt).Item("Workphone") Is DBNull.Value, "", theData.Tables(0).Rows(Cnt).Item("Workphone"))
+                    If WhereEmail = "" Then WhereEmail = IIf(theData.Tables(0).Rows(Cnt).Item("Email") Is DBNull.Value, "", theData.Tables(0).Rows(Cnt).Item("Email"))
+                    If WhereCard = "" Then WhereCard = IIf(theData.Tables(0).Rows(Cnt).Item("CreditCardNumber") Is DBNull.Value, "", theData.Tables(0).Rows(Cnt).Item("CreditCardNumber"))
+                    If WhereFunding = "" Then WhereFunding = IIf(theData.Tables(0).Rows(Cnt).Item("cardexpires") Is DBNull.Value, "", theData.Tables(0).Rows(Cnt).Item("cardexpires"))
                 Next Cnt
             End If
         End If
