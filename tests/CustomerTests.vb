@@ -141,6 +141,8 @@ Public Class CustomerTests
         AddCustomer("'KOWXY', 'B', '7 OAK ST', '', '', NULL, NULL")
         AddSale("Spring", other, "K2", "3/1/2026", "SOLD")
         AddSale("Spring", third, "K3", "3/1/2026", "SOLD")
+        theDBClass.doCustomerExecute("UPDATE theCustomers SET Subscriber=True WHERE CustomerID=" & other)
+        theDBClass.doCustomerExecute("UPDATE theCustomers SET Group3Chk=True WHERE CustomerID=" & third)
         Dim dupes = OpenDupes("KOW")
         Assert.Equal({"KOWAL, JAN", "KOWALS, J", "KOWALZ, K", "KOWX, A", "KOWXY, B"}, Names(dupes.List2))
 
@@ -156,6 +158,7 @@ Public Class CustomerTests
         Assert.Equal({top, top}, theDBClass.getGlbDataset("Projects\Spring.mdb", "SELECT CustomerID FROM Financials WHERE Seat LIKE 'K%'").Tables(0).Rows.Cast(Of DataRow).Select(Function(row) CInt(row(0))))
         Assert.True(Customer(other)("Deleted") AndAlso Customer(third)("Deleted"))
         Assert.Equal({"555-000-1111", "jan@example.com"}, {Customer(top)("Telephone"), Customer(top)("Email")})
+        Assert.True(Customer(top)("Subscriber") AndAlso Customer(top)("Group3Chk"))
         Assert.Equal({"KOWAL, JAN", "KOWX, A", "KOWXY, B"}, Names(dupes.List1))
         dupes.ExitButn.PerformClick()
     End Sub
@@ -236,10 +239,23 @@ Public Class CustomerTests
         Assert.True(Customer(dana)("Group2Chk"))
         Assert.Equal({"PO BOX 4", "62701"}, {Customer(dana)("MAddLine1"), Customer(dana)("MZip")})
 
-        Assert.Equal("Missing Customer Information!", Dialogs.Run(Sub() dialog.OKButn.PerformClick(), "No").Single().Caption)
-        Assert.False(dialog.IsDisposed)
-        Dialogs.Run(Sub() dialog.OKButn.PerformClick(), "Yes")
+        Assert.Empty(Dialogs.Run(Sub() dialog.OKButn.PerformClick()))
         Assert.True(dialog.IsDisposed)
+        Assert.Equal(dana, glbCustomerID)
+
+        ' As its caller opens it: with only a work phone, OK asks about the home phone; No keeps the dialog open.
+        theDBClass.doCustomerExecute("UPDATE theCustomers SET Telephone='', WorkPhone='555-999-0000' WHERE CustomerID=" & dana)
+        dialog = New frmCustomerInfo()
+        Dim asked As New List(Of (Caption As String, Text As String))
+        AddHandler dialog.Shown, Sub() dialog.BeginInvoke(New Action(
+            Sub()
+                dialog.SearchText.Text = "dialog"
+                dialog.List1.SelectedIndex = 0
+                asked.AddRange(Dialogs.Run(Sub() dialog.OKButn.PerformClick(), "No"))
+                asked.AddRange(Dialogs.Run(Sub() dialog.OKButn.PerformClick(), "Yes"))
+            End Sub))
+        dialog.ShowDialog()
+        Assert.Equal({"Missing Customer Information!", "Missing Customer Information!"}, asked.Select(Function(s) s.Caption))
         Assert.Equal(dana, glbCustomerID)
 
         dialog = New frmCustomerInfo()

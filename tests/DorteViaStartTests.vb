@@ -19,6 +19,10 @@ Public Class DorteViaStartTests
         Assert.False(window.mnuCoupons.Enabled OrElse window.mnuServiceCharge.Enabled OrElse window.mnuInt1.Enabled)
         Assert.False(window.mnuNewProject.Enabled OrElse window.mnuDB.Enabled)
         Assert.True(window.mnuLogin.Enabled AndAlso window.mnuRenew.Enabled)
+        Dim renew As New frmRenewal()
+        renew.Show()
+        Assert.Equal({"Temporary Grace Period Key", CStr(Today.AddDays(15))}, {renew.StatusText.Text, renew.ExpiresText.Text})
+        renew.Dispose()
 
         Dim again As New frmMain()
         said = Dialogs.Run(Sub() again.Show())

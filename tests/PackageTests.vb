@@ -190,6 +190,13 @@ Public Class PackageTests
         Assert.Empty(Dialogs.Run(Sub() models.AddButn.PerformClick()))
         Assert.Equal("Front 40 35", Rows("SELECT * FROM [PriceModels_Hamlet]").Select(Function(r) r("Description") & " " & r("Category1") & " " & r("AllocAmount1")).Single())
         Assert.True(CBool(Rows("SELECT * FROM [PrModelCategoryNames_Hamlet]").Single()("IsInPkg")))
+        models.PrMDescAddText.Text = "Rear"
+        Boxes(models, "CatText")(1).Text = "30"
+        Boxes(models, "AllocAmountText")(1).Text = "25"
+        models.AddButn.PerformClick()
+        models.ListBox1.SelectedIndex = 0
+        models.RemoveButn.PerformClick()
+        Assert.Equal("1 Rear 30 25", Rows("SELECT * FROM [PriceModels_Hamlet]").Select(Function(r) r("ModelID") & " " & r("Description") & " " & r("Category1") & " " & r("AllocAmount1")).Single())
     End Sub
 
     <Fact>

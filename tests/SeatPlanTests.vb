@@ -170,7 +170,7 @@ Public Class SeatPlanTests
         ClickSeat(plan, 7, 1)
         plan.AisleIndText.Text = "1"
         Assert.Equal("Please use an Aisle Indicator like, 'A', 'B', 'C', or 'D'...", Dialogs.Run(Sub() plan.Button1.PerformClick()).Single().Text)
-        plan.AisleIndText.Text = "B"
+        plan.AisleIndText.Text = "b"
         plan.Button1.PerformClick()
         Assert.Equal(2, Seat(7, 1).PrModel)
 

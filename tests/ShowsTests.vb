@@ -197,8 +197,7 @@ Public Class ShowsTests
         Assert.Equal({"Adult", "Child"}, Rows("SELECT * FROM PrModelCategoryNames_Lear").Cast(Of DataRow).Single().ItemArray.Skip(1).Take(2))
         models.ListBox1.SelectedIndex = 0
         models.RemoveButn.PerformClick()
-        Assert.StartsWith("1 ", stored().Single())
-        Assert.EndsWith(" 27.5 15", stored().Single())
+        Assert.Equal("1 Rear Stalls 27.5 15", stored().Single())
         Assert.Equal(("Price Models Assigned!", "Please proceed with assigning price codes to the seats ..."), Dialogs.Run(Sub() models.ExitButn.PerformClick()).Single())
         Assert.True(models.IsDisposed AndAlso shows.AssignPrModelButn.Enabled)
     End Sub

@@ -301,11 +301,11 @@ Partial Public Class frmCustomerInfo
             txtID.Text = glbCustomerID
         End If
 
-        ' Answering No keeps the form open with focus on InfoText14. Yes closes it as usual.
-        If InfoText14.Text = "" Then
+        ' Answering No keeps the form open with focus on InfoText13. Yes closes it as usual.
+        If InfoText13.Text = "" Then
             theResponse = MsgBox("The Home Telephone Number Is Empty..." + vbCrLf + vbCrLf + "Continue anyway?", MsgBoxStyle.YesNo + MsgBoxStyle.Information, "Missing Customer Information!")
             If theResponse = DialogResult.No Then
-                InfoText14.Focus()
+                InfoText13.Focus()
                 Exit Sub
             End If
         End If

@@ -624,16 +624,23 @@ Public Class frmCustomerInfoA
                     WhereMemo = WhereMemo & IIf(theData.Tables(0).Rows(Cnt).Item("memoData") Is DBNull.Value, "", vbCrLf & theData.Tables(0).Rows(Cnt).Item("memoData"))
                     WhereMemo = WhereMemo.Replace("'", "")
 
-                    ' Each flag is OR-ed with the first returned duplicate row, so a flag already
-                    ' set on the survivor stays set. The Boolean turns into True or False in the
-                    ' SQL text.
-                    theDBClass.doCustomerExecute("UPDATE [theCustomers] SET [Subscriber]=" & (MyMemo Or theData.Tables(0).Rows(0).Item("Subscriber")) & " WHERE [CustomerID]=" & OtherID)
-                    theDBClass.doCustomerExecute("UPDATE [theCustomers] SET [Group1Chk]=" & (MyEmail Or theData.Tables(0).Rows(0).Item("Group1Chk")) & " WHERE [CustomerID]=" & OtherID)
-                    theDBClass.doCustomerExecute("UPDATE [theCustomers] SET [Group2Chk]=" & (MyTel Or theData.Tables(0).Rows(0).Item("Group2Chk")) & " WHERE [CustomerID]=" & OtherID)
-                    theDBClass.doCustomerExecute("UPDATE [theCustomers] SET [Group3Chk]=" & (MyWorkP Or theData.Tables(0).Rows(0).Item("Group3Chk")) & " WHERE [CustomerID]=" & OtherID)
-                    theDBClass.doCustomerExecute("UPDATE [theCustomers] SET [Group4Chk]=" & (MyCard Or theData.Tables(0).Rows(0).Item("Group4Chk")) & " WHERE [CustomerID]=" & OtherID)
-                    theDBClass.doCustomerExecute("UPDATE [theCustomers] SET [Group5Chk]=" & (MyGroup5 Or theData.Tables(0).Rows(0).Item("Group5Chk")) & " WHERE [CustomerID]=" & OtherID)
-                    theDBClass.doCustomerExecute("UPDATE [theCustomers] SET [Group6Chk]=" & (MyGroup6 Or theData.Tables(0).Rows(0).Item("Group6Chk")) & " WHERE [CustomerID]=" & OtherID)
+                    ' Each duplicate's flags are OR-ed into the survivor's, so a flag set on the
+                    ' survivor or on any duplicate stays set. The Boolean turns into True or False
+                    ' in the SQL text.
+                    MyMemo = MyMemo Or theData.Tables(0).Rows(Cnt).Item("Subscriber")
+                    MyEmail = MyEmail Or theData.Tables(0).Rows(Cnt).Item("Group1Chk")
+                    MyTel = MyTel Or theData.Tables(0).Rows(Cnt).Item("Group2Chk")
+                    MyWorkP = MyWorkP Or theData.Tables(0).Rows(Cnt).Item("Group3Chk")
+                    MyCard = MyCard Or theData.Tables(0).Rows(Cnt).Item("Group4Chk")
+                    MyGroup5 = MyGroup5 Or theData.Tables(0).Rows(Cnt).Item("Group5Chk")
+                    MyGroup6 = MyGroup6 Or theData.Tables(0).Rows(Cnt).Item("Group6Chk")
+                    theDBClass.doCustomerExecute("UPDATE [theCustomers] SET [Subscriber]=" & MyMemo & " WHERE [CustomerID]=" & OtherID)
+                    theDBClass.doCustomerExecute("UPDATE [theCustomers] SET [Group1Chk]=" & MyEmail & " WHERE [CustomerID]=" & OtherID)
+                    theDBClass.doCustomerExecute("UPDATE [theCustomers] SET [Group2Chk]=" & MyTel & " WHERE [CustomerID]=" & OtherID)
+                    theDBClass.doCustomerExecute("UPDATE [theCustomers] SET [Group3Chk]=" & MyWorkP & " WHERE [CustomerID]=" & OtherID)
+                    theDBClass.doCustomerExecute("UPDATE [theCustomers] SET [Group4Chk]=" & MyCard & " WHERE [CustomerID]=" & OtherID)
+                    theDBClass.doCustomerExecute("UPDATE [theCustomers] SET [Group5Chk]=" & MyGroup5 & " WHERE [CustomerID]=" & OtherID)
+                    theDBClass.doCustomerExecute("UPDATE [theCustomers] SET [Group6Chk]=" & MyGroup6 & " WHERE [CustomerID]=" & OtherID)
 
                     ' Phone, email and card fields are taken from the duplicate data only when the
                     ' survivor's value is empty.

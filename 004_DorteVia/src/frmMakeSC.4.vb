@@ -159,14 +159,13 @@ Partial Public Class frmMakeSC
             If ctlImage(idx).Tag.Substring(1, 1) = "0" Or ctlImage(idx).Tag.Substring(1, 1) = "3" Then
                 If ctlImage(idx).Tag.Substring(1, 1) = "3" Then
                     ctlImage(idx).Tag = "N" & "3"
-                    ' Converts the letter to a number: 'A' gives 1 and 'B' gives 2, while a
-                    ' lowercase 'a' gives 33.
-                    ctlImage(idx).PrModel = Asc(AisleIndText.Text) - 64
+                    ' Converts the letter to a number: 'A' or 'a' gives 1 and 'B' or 'b' gives 2.
+                    ctlImage(idx).PrModel = Asc(UCase(AisleIndText.Text)) - 64
 
                     PaintSeat(idx, Me.ADAImage)
                 Else
                     ctlImage(idx).Tag = "N" & "0"
-                    ctlImage(idx).PrModel = Asc(AisleIndText.Text) - 64
+                    ctlImage(idx).PrModel = Asc(UCase(AisleIndText.Text)) - 64
                     PaintSeat(idx, Me.Step5Img)
                 End If
                 ListBox1.Items.RemoveAt(i)

@@ -529,14 +529,18 @@ Public Class frmPriceModels
             ' First remove all rows from the index.
             theDBClass.doProjectExecute("DELETE FROM [" & ("PriceModels_" & SNameArr(0)) & "]")
 
-            ' then remove the line from the listbox
+            ' then remove the line from the listbox, and its row from a copy of the rows read
+            ' above (DBClass clears the dataset it returned at its next read)
+            NewDataSet8 = NewDataSet8.Copy()
+            NewDataSet8.Tables(0).Rows.RemoveAt(ListBox1.SelectedIndex)
             ListBox1.Items.RemoveAt(ListBox1.SelectedIndex)
 
             ' and re-fill the table 
             Dim itemCnt As Integer
             ' Rows are re-inserted with ModelID equal to the new list position plus 1, so IDs stay
             ' contiguous from 1. Selecting each line reloads its amounts into the input boxes, and
-            ' the INSERT then reads them from there.
+            ' the INSERT then reads them from there; the description and allocations come from the
+            ' line's row read before the DELETE.
             For itemCnt = 0 To ListBox1.Items.Count - 1
                 If ListBox1.SelectedIndex <> itemCnt Then
                     ListBox1.SelectedIndex = itemCnt
@@ -546,9 +550,9 @@ Public Class frmPriceModels
                     ListBox1_SelectedIndexChanged(sender, e)
                 End If
                 If formLbl.Text = "NON-PACKAGE" And inPkg.Checked = True Then
-                    theDBClass.doProjectExecute("INSERT INTO [" & ("PriceModels_" & SNameArr(0)) & "] ([Description], [ModelID], [Category1],[Category2],[Category3],[Category4],[Category5],[Category6],[Category7],[Category8],[Category9], [AllocAmount1], [AllocAmount2],[AllocAmount3],[AllocAmount4],[AllocAmount5],[AllocAmount6],[AllocAmount7],[AllocAmount8],[AllocAmount9])" & " VALUES ('" & IIf(PKG_or_NO = True, "", SqlQuote(PrMDescAddText.Text)) & "'," & ListBox1.SelectedIndex + 1 & "," & CDec(Val(CatText(1).Text)) & ", " & CDec(Val(CatText(2).Text)) & ", " & CDec(Val(CatText(3).Text)) & ", " & CDec(Val(CatText(4).Text)) & ", " & CDec(Val(CatText(5).Text)) & ", " & CDec(Val(CatText(6).Text)) & ", " & CDec(Val(CatText(7).Text)) & ", " & CDec(Val(CatText(8).Text)) & ", " & CDec(Val(CatText(9).Text)) & ", " & CDec(Val(AllocAmountText(1).Text)) & ", " & CDec(Val(AllocAmountText(2).Text)) & ", " & CDec(Val(AllocAmountText(3).Text)) & ", " & CDec(Val(AllocAmountText(4).Text)) & ", " & CDec(Val(AllocAmountText(5).Text)) & ", " & CDec(Val(AllocAmountText(6).Text)) & ", " & CDec(Val(AllocAmountText(7).Text)) & ", " & CDec(Val(AllocAmountText(8).Text)) & ", " & CDec(Val(AllocAmountText(9).Text)) & ")")
+                    theDBClass.doProjectExecute("INSERT INTO [" & ("PriceModels_" & SNameArr(0)) & "] ([Description], [ModelID], [Category1],[Category2],[Category3],[Category4],[Category5],[Category6],[Category7],[Category8],[Category9], [AllocAmount1], [AllocAmount2],[AllocAmount3],[AllocAmount4],[AllocAmount5],[AllocAmount6],[AllocAmount7],[AllocAmount8],[AllocAmount9])" & " VALUES ('" & IIf(PKG_or_NO = True, "", SqlQuote(NewDataSet8.Tables(0).Rows(itemCnt)("Description"))) & "'," & ListBox1.SelectedIndex + 1 & "," & CDec(Val(CatText(1).Text)) & ", " & CDec(Val(CatText(2).Text)) & ", " & CDec(Val(CatText(3).Text)) & ", " & CDec(Val(CatText(4).Text)) & ", " & CDec(Val(CatText(5).Text)) & ", " & CDec(Val(CatText(6).Text)) & ", " & CDec(Val(CatText(7).Text)) & ", " & CDec(Val(CatText(8).Text)) & ", " & CDec(Val(CatText(9).Text)) & ", " & CDec(NewDataSet8.Tables(0).Rows(itemCnt)("AllocAmount1")) & ", " & CDec(NewDataSet8.Tables(0).Rows(itemCnt)("AllocAmount2")) & ", " & CDec(NewDataSet8.Tables(0).Rows(itemCnt)("AllocAmount3")) & ", " & CDec(NewDataSet8.Tables(0).Rows(itemCnt)("AllocAmount4")) & ", " & CDec(NewDataSet8.Tables(0).Rows(itemCnt)("AllocAmount5")) & ", " & CDec(NewDataSet8.Tables(0).Rows(itemCnt)("AllocAmount6")) & ", " & CDec(NewDataSet8.Tables(0).Rows(itemCnt)("AllocAmount7")) & ", " & CDec(NewDataSet8.Tables(0).Rows(itemCnt)("AllocAmount8")) & ", " & CDec(NewDataSet8.Tables(0).Rows(itemCnt)("AllocAmount9")) & ")")
                 Else
-                    theDBClass.doProjectExecute("INSERT INTO [" & ("PriceModels_" & SNameArr(0)) & "] ([Description], [ModelID], [Category1],[Category2],[Category3],[Category4],[Category5],[Category6],[Category7],[Category8],[Category9], [AllocAmount1], [AllocAmount2],[AllocAmount3],[AllocAmount4],[AllocAmount5],[AllocAmount6],[AllocAmount7],[AllocAmount8],[AllocAmount9])" & " VALUES ('" & IIf(PKG_or_NO = True, "", SqlQuote(PrMDescAddText.Text)) & "'," & ListBox1.SelectedIndex + 1 & "," & CDec(Val(CatText(1).Text)) & ", " & CDec(Val(CatText(2).Text)) & ", " & CDec(Val(CatText(3).Text)) & ", " & CDec(Val(CatText(4).Text)) & ", " & CDec(Val(CatText(5).Text)) & ", " & CDec(Val(CatText(6).Text)) & ", " & CDec(Val(CatText(7).Text)) & ", " & CDec(Val(CatText(8).Text)) & ", " & CDec(Val(CatText(9).Text)) & ", 0,0,0,0,0,0,0,0,0)")
+                    theDBClass.doProjectExecute("INSERT INTO [" & ("PriceModels_" & SNameArr(0)) & "] ([Description], [ModelID], [Category1],[Category2],[Category3],[Category4],[Category5],[Category6],[Category7],[Category8],[Category9], [AllocAmount1], [AllocAmount2],[AllocAmount3],[AllocAmount4],[AllocAmount5],[AllocAmount6],[AllocAmount7],[AllocAmount8],[AllocAmount9])" & " VALUES ('" & IIf(PKG_or_NO = True, "", SqlQuote(NewDataSet8.Tables(0).Rows(itemCnt)("Description"))) & "'," & ListBox1.SelectedIndex + 1 & "," & CDec(Val(CatText(1).Text)) & ", " & CDec(Val(CatText(2).Text)) & ", " & CDec(Val(CatText(3).Text)) & ", " & CDec(Val(CatText(4).Text)) & ", " & CDec(Val(CatText(5).Text)) & ", " & CDec(Val(CatText(6).Text)) & ", " & CDec(Val(CatText(7).Text)) & ", " & CDec(Val(CatText(8).Text)) & ", " & CDec(Val(CatText(9).Text)) & ", 0,0,0,0,0,0,0,0,0)")
                 End If
             Next
         End If

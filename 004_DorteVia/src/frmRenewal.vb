@@ -48,7 +48,7 @@ Public Class frmRenewal
         Dim DecrapVar As New cypher
         ' The decrypted access code must match the part of the decrypted renewal key before "=",
         ' or the key is shown as a grace-period key.
-        BusinessKey = DecrapVar.DecryptString(AccessText.Text, "<SECRET_KEY_1>", "<SECRET_KEY_2>")
+        BusinessKey = DecrapVar.DecryptString(AccessText.Text, "PLACEHOLDER_KEY", "PLACEHOLDER_IV")
 
         If ZALVINIAKey.Tables(0).Rows(0)("RenewalKey") IsNot DBNull.Value Then
             RenewText.Text = ZALVINIAKey.Tables(0).Rows(0)("RenewalKey")
@@ -56,7 +56,7 @@ Public Class frmRenewal
             RenewText.Text = "[none]"
         End If
         lRenewal = RenewText.Text
-        DecrapedText = DecrapVar.DecryptString(RenewText.Text, "<SECRET_KEY_1>", "<SECRET_KEY_2>")
+        DecrapedText = DecrapVar.DecryptString(RenewText.Text, "PLACEHOLDER_KEY", "PLACEHOLDER_IV")
         ' The status starts as valid, and each later check overwrites it, so the last one that
         ' matches wins. An expired date outranks FREE or temporary.
         StatusText.BackColor = Color.Green
