@@ -59,23 +59,28 @@ Public Class InternetTests
     End Sub
 
     <Fact>
-    Public Sub TheMasterSwitchAsksThenWritesItsBatchFileAndRunsIt()
-        Dim sales = OpenSales()
-        Dim batch = Path.Combine(Application.StartupPath, "TSSsalesDWN.bat")
-        File.Delete(batch)
-        Assert.Equal(("Are You Sure", "You are about to DISABLE ALL INTERNET SALES"), Dialogs.Run(Sub() sales.CheckBox1.Checked = False, "No").Single())
-        Assert.True(sales.CheckBox1.Checked)
-        Assert.False(File.Exists(batch))
-        Dim failed As Exception = Nothing
-        Dialogs.Run(Sub() failed = Record.Exception(Sub() sales.CheckBox1.Checked = False), "Yes")
+    Public Sub TheMasterSwitchAsksThenRunsItsBatchFileToPutTheDisabledOrEnabledPageInPlace()
+        Dim web = ZALVINIAInternetSalesPATH, page = Path.Combine(web, "ZALVINIA_sales_1.aspx")
+        For Each state In {"_dwn", "_up"}
+            File.WriteAllText(Path.Combine(web, "ZALVINIA_sales_1" & state & ".aspx"), state)
+            File.WriteAllText(Path.Combine(web, "ZALVINIA_sales_1" & state & ".aspx.resx"), state & " resx")
+        Next
+        File.WriteAllText(page, "on sale")
+        Dim batches = {"TSSsalesDWN.bat", "TSSsalesUP.bat"}.Select(Function(b) Path.Combine(Application.StartupPath, b)).ToArray()
+        Array.ForEach(batches, AddressOf File.Delete)
         Try
-            Dim web = ZALVINIAInternetSalesPATH
+            Dim sales = OpenSales()
+            Assert.Equal(("Are You Sure", "You are about to DISABLE ALL INTERNET SALES"), Dialogs.Run(Sub() sales.CheckBox1.Checked = False, "No").Single())
+            Assert.True(sales.CheckBox1.Checked)
+            Assert.False(File.Exists(batches(0)))
+            Dialogs.Run(Sub() sales.CheckBox1.Checked = False, "Yes")
             Assert.Equal({"copy """ & web & "\ZALVINIA_sales_1_dwn.aspx"" """ & web & "\ZALVINIA_sales_1.aspx""", "copy """ & web & "\ZALVINIA_sales_1_dwn.aspx.resx"" """ & web & "\ZALVINIA_sales_1.aspx.resx""",
-                          "Rem", "Rem", "pause"}, File.ReadAllLines(batch))
-            ' A Windows batch file: Mono's Shell finds no program by that name and throws.
-            Assert.IsType(Of FileNotFoundException)(failed)
+                          "Rem", "Rem", "pause"}, File.ReadAllLines(batches(0)))
+            Assert.Equal({"_dwn", "_dwn resx", "Internet Sales are DISABLED", "Red"}, {File.ReadAllText(page), File.ReadAllText(page & ".resx"), sales.CheckBox1.Text, sales.Panel2.BackColor.Name})
+            Dialogs.Run(Sub() sales.CheckBox1.Checked = True, "Yes")
+            Assert.Equal({"_up", "_up resx", "Internet Sales are ENABLED", "Lime"}, {File.ReadAllText(page), File.ReadAllText(page & ".resx"), sales.CheckBox1.Text, sales.Panel2.BackColor.Name})
         Finally
-            File.Delete(batch)
+            Array.ForEach(batches, AddressOf File.Delete)
         End Try
     End Sub
 

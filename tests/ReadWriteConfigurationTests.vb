@@ -101,6 +101,12 @@ Public Class ReadWriteConfigurationTests
     End Sub
 
     <Fact>
+    Public Sub ExitClosesTheWindow()
+        form.Button2.PerformClick()
+        Assert.True(form.IsDisposed)
+    End Sub
+
+    <Fact>
     Public Sub DeleteRemovesTheKey()
         OpenAndClickRow(0)
         AssertClickSays(form.DeleteButn, "Configuration setting removed!")

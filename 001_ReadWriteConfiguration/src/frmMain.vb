@@ -61,10 +61,10 @@ Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' End stops the process at once, without the usual form closing events.
+    ''' Closing the main form ends Application.Run in Main, and with it the program.
     ''' </summary>
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        End
+        Me.Close()
     End Sub
 
     Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

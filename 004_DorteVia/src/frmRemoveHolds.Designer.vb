@@ -79,6 +79,7 @@ Partial Class frmRemoveHolds
         '
         'ListBox
         '
+        Me.ListBox.BackColor = System.Drawing.SystemColors.Window
         Me.ListBox.Font = New System.Drawing.Font("Courier New", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ListBox.Location = New System.Drawing.Point(14, 80)
         Me.ListBox.Name = "ListBox"

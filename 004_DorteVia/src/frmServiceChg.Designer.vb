@@ -72,6 +72,7 @@ Partial Class frmServiceChg
         '
         'List1
         '
+        Me.List1.BackColor = System.Drawing.SystemColors.Window
         Me.List1.Font = New System.Drawing.Font("Courier New", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.List1.ItemHeight = 16
         Me.List1.Location = New System.Drawing.Point(44, 79)

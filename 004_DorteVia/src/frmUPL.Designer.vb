@@ -108,6 +108,7 @@ Partial Class frmUPL
         '
         'UserList
         '
+        Me.UserList.BackColor = System.Drawing.SystemColors.Window
         Me.UserList.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.UserList.ItemHeight = 18
         Me.UserList.Location = New System.Drawing.Point(10, 28)
