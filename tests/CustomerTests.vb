@@ -166,8 +166,8 @@ Public Class CustomerTests
     <Fact>
     Public Sub ValidateReportsTheProblemCustomersPageByPageAndPrints()
         Dim crypt As New cypher
-        AddCustomer("'VCARD', 'GOOD', '1 A ST', '555-123-4567', 'g@x.com', '" & crypt.EncryptString("4111111111111111", "CARD_KEY_PLACEHOLDER", "CARD_IV_PLACEHOLDER") & "', '12/31/2099'")
-        AddCustomer("'VCARD', 'SHORT', '1 A ST', '555-123-4567', 'bad mail', '" & crypt.EncryptString("4111", "CARD_KEY_PLACEHOLDER", "CARD_IV_PLACEHOLDER") & "', '1/1/2020'")
+        AddCustomer("'VCARD', 'GOOD', '1 A ST', '555-123-4567', 'g@x.com', '" & crypt.EncryptString("4111111111111111", "YOUR_CARD_KEY", "YOUR_CARD_IV") & "', '12/31/2099'")
+        AddCustomer("'VCARD', 'SHORT', '1 A ST', '555-123-4567', 'bad mail', '" & crypt.EncryptString("4111", "YOUR_CARD_KEY", "YOUR_CARD_IV") & "', '1/1/2020'")
         For i = 10 To 29
             AddCustomer("'VPHONE" & i & "', 'X', NULL, '555', 'v@x.com', NULL, 'soon'")
         Next

@@ -61,6 +61,17 @@ Public Class TicketTests
     End Sub
 
     <Fact>
+    Public Sub EachObjectShowsItsOwnDescriptionWhereverItStands()
+        Pick(0)
+        Dim described = Function(label As String)
+                            te.TicketObjList.SelectedItem = te.TicketObjList.Items.Cast(Of String).Single(Function(s) s.StartsWith(label & " "))
+                            Return te.DescLbl.Text
+                        End Function
+        Assert.Equal({"This is the Price Code description, i.e. 'Full Price'", "This is the Service Charge Per Ticket", "A Show Specific Field 4 you assign when creating the show", "A Logo or Image", "A Code 3 of 9 Bar Code"},
+                     {"Price Code Desc", "Service Charge / Ticket", "Show Specific Field 4", "Image", "BAR CODE"}.Select(described))
+    End Sub
+
+    <Fact>
     Public Sub MovesNudgesAndFormatsAnObjectThenAddsEachKind()
         Dim seat = PickSeat()
         Assert.Equal("The Seat", te.CurSelectedText.Text)
@@ -182,5 +193,26 @@ Public Class TicketTests
         Assert.StartsWith("ViewPro print page 1 of 1", shown)
         Assert.Contains("bold: PETER PAN", shown)
         Assert.DoesNotContain("rectangle", shown)
+    End Sub
+
+    <Fact>
+    Public Sub TheTestTicketPrintsTheFirstPriceOfTheShowThatUsesTheTemplate()
+        Dim file = Path.Combine(data.Folder, "Projects", "Spring.mdb")
+        IO.File.Copy(Path.Combine(data.Folder, "MT_DBases", "MT_Project.mdb"), file)
+        theDBClass.ProjectDBConnect("Spring.mdb")
+        thisProject = "Spring"
+        For Each copy In {"MT_Show Hamlet", "SC_Show_0 SC_Hamlet_1", "PriceModels PriceModels_Hamlet", "PrModelCategoryNames PrModelCategoryNames_Hamlet"}
+            Assert.True(theDBClass.copyTableAndDataToNew("Projects\Spring.mdb", copy.Split(" "c)(0), file, copy.Split(" "c)(1)))
+        Next
+        For Each statement In {"INSERT INTO theShows (theShows, ShowTicketName, ShowTicketTemplateID) VALUES ('Hamlet_1', 'HAMLET', 1)",
+                               "INSERT INTO [Hamlet] (Performances) VALUES (#3/1/2027 19:30#)",
+                               "INSERT INTO [PriceModels_Hamlet] (ModelID, Description, Category1) VALUES (1, 'Adult', 35.5)"}
+            Assert.True(theDBClass.doProjectExecute(statement))
+        Next
+        Pick(0)
+        Dim shown = Printed(Sub() te.ViewButn.PerformClick())
+        Assert.Empty(said)
+        Assert.Contains("bold: HAMLET", shown)
+        Assert.Contains("$35.50", shown)
     End Sub
 End Class

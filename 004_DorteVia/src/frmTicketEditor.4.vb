@@ -360,9 +360,7 @@ Partial Public Class frmTicketEditor
 						Case 5
 							thePrintString = theSectionDescription
 						Case 6
-							' CInt rounds the price to a whole number before "0.00" formatting, so
-							' "35.50" prints as "36.00".
-							thePrintString = theDBClass.GetCurrencySymbol & Format(CInt(theString), "0.00")
+							thePrintString = theDBClass.GetCurrencySymbol & Format(CDbl(theString), "0.00")
 						Case 28 '$PKG.$$ THIS IS THE ITEM LABEL FOR PACKAGE ITEMS ONLY...
 							thePrintString = "$PKG.$$"
 						Case 23 '$SVC THIS IS THE ITEM LABEL FOR PACKAGE ITEMS WITH SERVICES ONLY...

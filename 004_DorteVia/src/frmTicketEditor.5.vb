@@ -135,62 +135,64 @@ Partial Public Class frmTicketEditor
     End Sub
 
     Private Sub TicketObjList_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TicketObjList.SelectedIndexChanged
-        ' The descriptions follow list position, so they must stay in the same order as
-        ' TicketObjList's items.
-        Select Case TicketObjList.SelectedIndex
-            Case 0
+        ' The description follows the entry's type code, the part after "|", wherever the entry stands.
+        If TicketObjList.SelectedIndex = -1 Then Exit Sub
+        Select Case CInt(TicketObjList.SelectedItem.ToString.Split("|")(1))
+            Case objTypeShowName
                 Me.DescLbl.Text = "This will appear as the 'Full Text Name' you assigned for the show"
-            Case 1
+            Case objTypePerformanceDate
                 Me.DescLbl.Text = "This is the Performance Date (Sat. July 4, 2004)"
-            Case 2
+            Case objTypePerfDateShort
                 Me.DescLbl.Text = "This is the Performance Date as mm/dd/yy"
-            Case 3
+            Case objTypePerformanceTime
                 Me.DescLbl.Text = "This is the Performance Time"
-            Case 4
+            Case objTypeSeat
                 Me.DescLbl.Text = "This is the seat designation, such as 'A-101'"
-            Case 5
+            Case objTypeTheaterSection
                 Me.DescLbl.Text = "This is the 'section' that was specified for this seat"
-            Case 6
+            Case objTypeAisleIndicator
                 Me.DescLbl.Text = "This is the 'Aisle Indicator' which helps direct patrons to their seats."
-            Case 7
+            Case objTypeTicketAmount
                 Me.DescLbl.Text = "This is the dollar amount paid for this ticket"
-            Case 8
+            Case objTypePKGAllocAmt
                 Me.DescLbl.Text = "The Allocated Amount for this ticket in the PKG"
-            Case 9
+            Case objTypeCustName
                 Me.DescLbl.Text = "the Customer's First and Last Name"
-            Case 10
+            Case objTypeLastNameOnly
                 Me.DescLbl.Text = "The Customers Last Name Only"
-            Case 11
+            Case objTypeCustAddr1
                 Me.DescLbl.Text = "the Customer's Address (line 1)"
-            Case 12
+            Case objTypeCustAddr2
                 Me.DescLbl.Text = "the Customer's Address (line 2)"
-            Case 13
+            Case objTypeCustCityState
                 Me.DescLbl.Text = "the Customer's City and " & STATEStr
-            Case 14
+            Case objTypeCustZip
                 Me.DescLbl.Text = "the Customer's " & ZIPPOSTALStr & " code"
-            Case 15
+            Case objTypeTextBox
                 Me.DescLbl.Text = "This is a generic Textbox which you fill in... click in the box to modify the text"
-            Case 16
+            Case objTypePKGTextBox
                 Me.DescLbl.Text = "This is a generic Textbox for PKG Tickets only, which you fill in... click in the box to modify the text"
-            Case 17
+            Case objTypeCardNumber
                 Me.DescLbl.Text = "This is the customer's Credit Card Number in the form: XXXX XXXX XXXX 1234"
-            Case 18
+            Case objTypeThisIsYourReceipt
                 Me.DescLbl.Text = "This is a fixed string: 'This Is Your Receipt'"
-            Case 19
+            Case objTypePrModelDesc
                 Me.DescLbl.Text = "This is the Price Model description, i.e. 'Front Orchestra'"
-            Case 20
+            Case objTypePrCatDesc
+                Me.DescLbl.Text = "This is the Price Code description, i.e. 'Full Price'"
+            Case objTypeServiceCharge
                 Me.DescLbl.Text = "This is the Service Charge Per Ticket"
-            Case 21
+            Case objTypeSFT1
                 Me.DescLbl.Text = "A Show Specific Field 1 you assign when creating the show"
-            Case 22
+            Case objTypeSFT2
                 Me.DescLbl.Text = "A Show Specific Field 2 you assign when creating the show"
-            Case 23
+            Case objTypeSFT3
                 Me.DescLbl.Text = "A Show Specific Field 3 you assign when creating the show"
-            Case 24
+            Case objTypeSFT4
                 Me.DescLbl.Text = "A Show Specific Field 4 you assign when creating the show"
-            Case 25
+            Case objTypeImage
                 Me.DescLbl.Text = "A Logo or Image"
-            Case 26
+            Case objTypeBarCode
                 Me.DescLbl.Text = "A Code 3 of 9 Bar Code"
         End Select
     End Sub

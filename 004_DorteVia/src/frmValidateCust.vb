@@ -454,7 +454,7 @@ Public Class frmValidateCust
                             FieldStr2 = TempDS7.Tables(0).Rows(i).Item("CreditCardNumber").ToString.Trim
                             ' The stored value is encrypted, so its length says nothing until it
                             ' has been decrypted.
-                            FieldStr2 = theCrypt.DecryptString(FieldStr2, "CARD_KEY_PLACEHOLDER", "CARD_IV_PLACEHOLDER")
+                            FieldStr2 = theCrypt.DecryptString(FieldStr2, "YOUR_CARD_KEY", "YOUR_CARD_IV")
 
                             ' A decrypted number under 15 characters is flagged. A 16-digit number
                             ' passes.
