@@ -243,7 +243,7 @@ Public Class CustomerTests
         Assert.True(dialog.IsDisposed)
         Assert.Equal(dana, glbCustomerID)
 
-        ' As its caller opens it: with only a work phone, OK asks about the home phone; No keeps the dialog open.
+        ' As its caller opens it (modal over its own window): with only a work phone, OK asks about the home phone; No keeps the dialog open; OK gives the caller back its window.
         theDBClass.doCustomerExecute("UPDATE theCustomers SET Telephone='', WorkPhone='555-999-0000' WHERE CustomerID=" & dana)
         dialog = New frmCustomerInfo()
         Dim asked As New List(Of (Caption As String, Text As String))
@@ -254,7 +254,11 @@ Public Class CustomerTests
                 asked.AddRange(Dialogs.Run(Sub() dialog.OKButn.PerformClick(), "No"))
                 asked.AddRange(Dialogs.Run(Sub() dialog.OKButn.PerformClick(), "Yes"))
             End Sub))
+        Dim caller As New Form()
+        caller.Show()
         dialog.ShowDialog()
+        Assert.True(caller.Enabled)
+        caller.Dispose()
         Assert.Equal({"Missing Customer Information!", "Missing Customer Information!"}, asked.Select(Function(s) s.Caption))
         Assert.Equal(dana, glbCustomerID)
 

@@ -7,6 +7,7 @@ Partial Public Class frmCustomerInfo
     Private Sub ExitButn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitButn.Click
         ' -1 tells the caller the screen was cancelled. OK uses 0 or a real ID.
         glbCustomerID = -1
+        Me.Close()
         Me.Dispose()
         ' Cleared after disposal so the shared reference never points at a disposed form.
         frmCustomerInfo.form = Nothing
@@ -310,6 +311,7 @@ Partial Public Class frmCustomerInfo
             End If
         End If
 
+        Me.Close()
         Me.Dispose()
         frmCustomerInfo.form = Nothing
     End Sub
