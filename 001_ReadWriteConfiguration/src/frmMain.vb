@@ -84,13 +84,13 @@ Public Class frmMain
 
         OFD.Filter = "Utility Config Files (*.config)|*.config"
         OFD.Title = "CMECF Utility Configuration Files..."
-        OFD.ShowDialog()
+        Dim dlgResult As DialogResult = OFD.ShowDialog()
 
         ' Cleared before the cancel check, so a cancelled dialog also leaves the domain with no
         ' configuration file set.
         ad.SetupInformation.ConfigurationFile = ""
 
-        If OFD.FileName = "" Then Exit Sub
+        If dlgResult <> DialogResult.OK OrElse OFD.FileName = "" Then Exit Sub
         FileNameText.Text = OFD.FileName
         loadConfigFile()
     End Sub
@@ -107,6 +107,7 @@ Public Class frmMain
     Private Sub ListView_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView.Click
         ' The value is set before the key; each TextChanged handler checks both boxes, so the
         ' buttons end up enabled once the key arrives.
+        If ListView.SelectedIndices.Count = 0 Then Exit Sub
         selectedItemtext.Text = ListView.Items(ListView.SelectedIndices.Item(0)).SubItems(1).Text
         KeyText.Text = ListView.Items(ListView.SelectedIndices.Item(0)).SubItems(0).Text
 
