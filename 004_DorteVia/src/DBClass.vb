@@ -85,6 +85,7 @@ Public Class DBClass
         Catch exc As Exception
             decodePassword = False
             DBErrorString = "Error during password decode: " & exc.Message
+            Exit Function
         End Try
         If CustomerDataset.Tables(0).Rows.Count = 0 Then
             decodePassword = False
@@ -97,8 +98,10 @@ Public Class DBClass
             decodePassword = True
             If CustomerDataset.Tables(0).Rows(0).Item("Level") = "ADMIN" Then
                 LoginLevel = 1
+                TheLEVEL = 1
             Else
                 LoginLevel = 0
+                TheLEVEL = 0
             End If
             Try
                 theRights = CustomerDataset.Tables(0).Rows(0).Item("AccessRights").ToString.Split("|")
@@ -260,7 +263,7 @@ Public Class DBClass
         Return True
     End Function
     Public Function CloseTransDB() As Boolean
-        CustomerDBConn.Close()
+        TransDBConn.Close()
     End Function
     Public Function CloseCustomerDB() As Boolean
         '***************************************************************************
@@ -461,6 +464,7 @@ Public Class DBClass
             DBErrorString = exc.Message
             doDONORExecute = False
         End Try
+        DonorDBConn.Close()
     End Function
 
     Public Function doCustomerExecute(ByVal thestring As String) As Boolean
@@ -577,6 +581,7 @@ Public Class DBClass
         Try
             glbAdapter.Fill(glbDataset, "theTable")
         Catch exc As Exception
+            DBErrorString = exc.Message
             Return Nothing
         End Try
         If glbDataset.Tables(0).Rows.Count = 0 Then
@@ -613,6 +618,7 @@ Public Class DBClass
         Try
             ScanAdapter.Fill(ScanDataset, "theTable")
         Catch exc As Exception
+            DBErrorString = exc.Message
             Return Nothing
         End Try
         If ScanDataset.Tables(0).Rows.Count = 0 Then
@@ -652,6 +658,7 @@ Public Class DBClass
         Try
             glbAdapter.Fill(glbDataset, "theTable")
         Catch exc As Exception
+            DBErrorString = exc.Message
             Return Nothing
         End Try
         If glbDataset.Tables(0).Rows.Count = 0 Then
@@ -776,7 +783,7 @@ Public Class DBClass
                     If thisDataset.Tables(0).Rows(thisRow).Item(i) Is System.DBNull.Value Then
                         theValueString = theValueString & "NULL, "
                     Else
-                        theValueString = theValueString & "#" & thisDataset.Tables(0).Rows(thisRow).Item(i) & "#, "
+                        theValueString = theValueString & "#" & CDate(thisDataset.Tables(0).Rows(thisRow).Item(i)).ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#, "
                     End If
                 ElseIf thisDataset.Tables(0).Columns(i).DataType Is GetType(System.Decimal) Then
                     If thisDataset.Tables(0).Rows(thisRow).Item(i) Is System.DBNull.Value Then
@@ -903,7 +910,10 @@ Public Class DBClass
             Try
                 Dim theRecCount As Integer = theSCANcommand.ExecuteNonQuery()
             Catch EXC As Exception
+                DBErrorString = EXC.Message
+                getScanID = -1
             End Try
+            theDBClass.CloseSCANDB()
         End If
     End Function
 
