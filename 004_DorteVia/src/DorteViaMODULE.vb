@@ -119,7 +119,7 @@ Module DorteViaMODULE
         Try
             theDBClass.glbDBConnect("MT_Dbases\Tickets.mdb")
             iCmd.Connection = theDBClass.glbDBConn
-            iCmd.CommandText = "Update tickets SET objSizeWidth = " & objSizeWidth & ", objSizeHeight = " & objSizeHeight & " Where TicketTemplateID=" & frmTicketEditor.theSelectedTemplateID & " and objTypeID=" & objTypeImage
+            iCmd.CommandText = "Update tickets SET objSizeWidth = " & objSizeWidth.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", objSizeHeight = " & objSizeHeight.ToString(System.Globalization.CultureInfo.InvariantCulture) & " Where TicketTemplateID=" & frmTicketEditor.theSelectedTemplateID & " and objTypeID=" & objTypeImage
             iCmd.ExecuteNonQuery()
         Catch iexp As Exception
         End Try
@@ -151,7 +151,7 @@ Module DorteViaMODULE
 
             ' OLE DB binds "?" markers by position, not by name, so the text parameter must be
             ' added before the picture parameter.
-            iCmd.CommandText = "insert into tickets (TicketTemplateID, objTypeID, objLocationX, objLocationY, objSizeWidth, objSizeHeight, objObjectText, objImage) VALUES ( " & frmTicketEditor.theSelectedTemplateID & ", " & objTypeImage & ", " & objLocationX & ", " & objLocationY & ", " & objSizeWidth & ", " & objSizeHeight & ", ?, ? )"
+            iCmd.CommandText = "insert into tickets (TicketTemplateID, objTypeID, objLocationX, objLocationY, objSizeWidth, objSizeHeight, objObjectText, objImage) VALUES ( " & frmTicketEditor.theSelectedTemplateID & ", " & objTypeImage & ", " & objLocationX & ", " & objLocationY & ", " & objSizeWidth.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", " & objSizeHeight.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", ?, ? )"
 
             ' The whole file is held in one array sized to the file length, so the stored blob is
             ' the file's bytes unchanged.
@@ -169,6 +169,8 @@ Module DorteViaMODULE
 
         Catch ex As Exception
             MsgBox("Error inserting IMAGE into TICKET TEMPLATE:" & ex.Message, MsgBoxStyle.Critical, "Sorry")
+        Finally
+            s.Close()
         End Try
 
     End Sub
