@@ -312,7 +312,8 @@ Public Class DatabaseToolsTests
     Public Sub ArchiveMovesAShowIntoANewArchiveFile()
         Dim arc As New frmArchive()
         arc.Show()
-        Dim project = MakeProject("Summer")
+        Dim project = Path.Combine(NewFolder(Path.Combine("Projects", "Old")), "Summer.mdb")
+        IO.File.Copy(MakeProject("Summer"), project)
         arc.TabControl1.SelectedIndex = 1
         Dialogs.Run(Sub() arc.Button9.PerformClick(), project)
         Assert.Equal({"Hamlet"}, arc.ShowList.Items.Cast(Of String))
@@ -326,9 +327,10 @@ Public Class DatabaseToolsTests
         Assert.Equal(2, Rows(archive, "SELECT * FROM [Hamlet]").Length)
         Assert.Equal({"A1", "A3"}, Rows(archive, "SELECT KnownAs FROM SC_Hamlet_2 WHERE PurchCategory=-9"))
         Assert.Equal(6, Rows(archive, "SELECT name FROM sqlite_master WHERE name LIKE '%Hamlet%'").Length)
-        Assert.Empty(Rows("Projects\Summer.mdb", "SELECT * FROM theShows"))
-        Assert.Empty(Rows("Projects\Summer.mdb", "SELECT * FROM Financials"))
-        Assert.Empty(Rows("Projects\Summer.mdb", "SELECT name FROM sqlite_master WHERE name LIKE '%Hamlet%'"))
+        Assert.Empty(Rows("Projects\Old\Summer.mdb", "SELECT * FROM theShows"))
+        Assert.Empty(Rows("Projects\Old\Summer.mdb", "SELECT * FROM Financials"))
+        Assert.Empty(Rows("Projects\Old\Summer.mdb", "SELECT name FROM sqlite_master WHERE name LIKE '%Hamlet%'"))
+        Assert.Equal({"Hamlet_1"}, Rows("Projects\Summer.mdb", "SELECT theShows FROM theShows"))
     End Sub
 
     <Fact>

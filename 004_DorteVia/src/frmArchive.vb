@@ -97,6 +97,7 @@ Public Class frmArchive
             'make sure dest is not a project folder ...
             If UCase(Desttext.Text) = UCase(driveMap & "\Projects") Then
                 MsgBox("You can not move the Archive into the main Projects folder...Please choose another folder...", MsgBoxStyle.Critical, "Sorry")
+                Desttext.Text = "Destination Project Database Folder"
                 Desttext.Focus()
             End If
         End If
@@ -134,9 +135,10 @@ Public Class frmArchive
         Try
             If RB1.Checked = True Then
                 'COPY (Snapshot)
-                System.IO.File.Copy(Me.SrcText.Text, doStr)
+                System.IO.File.Copy(Me.SrcText.Text, doStr, True)
             Else
                 'MOVE (Archive)
+                If System.IO.File.Exists(doStr) Then System.IO.File.Delete(doStr)
                 System.IO.File.Move(Me.SrcText.Text, doStr)
             End If
         Catch ex As Exception
@@ -159,7 +161,7 @@ Public Class frmArchive
         FolderBrowserDialog1.ShowDialog()
 
         'check destination
-        If UCase(CustDestText.Text) = UCase(driveMap & "\MT_Dbases\Customers.mdb") Then
+        If UCase(FolderBrowserDialog1.SelectedPath) = UCase(driveMap & "\MT_Dbases") Then
             MsgBox("You may not place the copy in the same folder as the original." & vbCrLf & vbCrLf & _
                     "Please choose another folder...", MsgBoxStyle.Critical, "Sorry")
             CustDestText.Focus()
@@ -442,9 +444,7 @@ Public Class frmArchive
             'get shows from this project
             ShowList.Items.Clear()
             thedataset = New DataSet
-            ' Only the file name is kept, so the query goes to \Projects\<filename> even if the
-            ' file was picked from a subfolder.
-            thedataset = theDBClass.getGlbDataset("\Projects\" & theOuterPath, "Select theShows From theShows")
+            thedataset = theDBClass.getGlbDataset(Stext.Text.Substring(Stext.Text.ToUpper.Replace("/", "\").IndexOf(driveMap.ToUpper.Replace("/", "\") & "\PROJECTS") + driveMap.Length), "Select theShows From theShows")
             If theDBClass.DBErrorString <> "" Then
                 MsgBox("There was an error retrieving the Shows: " & theDBClass.DBErrorString, MsgBoxStyle.Exclamation, "Sorry")
                 Exit Sub
@@ -472,7 +472,7 @@ Public Class frmArchive
             End If
 
             'allow selection of show to archive...
-            If DText.Text <> "Destination Project Database Filename" Then Me.ShowList.Enabled = True
+            If DText.Text <> "Destination Project Database Filename" And DText.Text <> "Destination Project Database Folder and Filename" Then Me.ShowList.Enabled = True
 
         End If
     End Sub
@@ -564,6 +564,7 @@ Public Class frmArchive
         Me.CB2.Checked = False
         Me.CB3.Checked = False
         Me.CB4.Checked = False
+        Me.CB5.Checked = False
 
         'check for errors
         If Me.Stext.Text = Me.DText.Text Then
@@ -592,7 +593,7 @@ Public Class frmArchive
 
         'get outerpath
         theOuterPath = Stext.Text.Substring(Stext.Text.LastIndexOfAny("\/".ToCharArray()) + 1)
-        theInnerPath = "\Projects\" & theOuterPath
+        theInnerPath = Stext.Text.Substring(Stext.Text.ToUpper.Replace("/", "\").IndexOf(driveMap.ToUpper.Replace("/", "\") & "\PROJECTS") + driveMap.Length)
 
         ' A single quote in the show name is doubled so the string literal stays closed, e.g.
         ' O'Neil becomes 'O''Neil'. The same escaping is used for every quoted show-name filter
@@ -1010,6 +1011,7 @@ archive_finished:
             'make sure dest is not a project folder ...
             If UCase(txtMDBDest.Text) = UCase(driveMap & "\MT_Dbases") Then
                 MsgBox("You can not move the Archive into the main NT_Dbases folder...Please choose another folder...", MsgBoxStyle.Critical, "Sorry")
+                txtMDBDest.Text = "Destination for ARCHIVE Database Folder"
                 txtMDBDest.Focus()
             End If
         End If
@@ -1045,9 +1047,10 @@ archive_finished:
         Try
             If RB3.Checked = True Then
                 'COPY (Snapshot)
-                System.IO.File.Copy(Me.txtMDBSrc.Text, doStr)
+                System.IO.File.Copy(Me.txtMDBSrc.Text, doStr, True)
             Else
                 'MOVE (Archive)
+                If System.IO.File.Exists(doStr) Then System.IO.File.Delete(doStr)
                 System.IO.File.Move(Me.txtMDBSrc.Text, doStr)
             End If
 
