@@ -320,8 +320,10 @@ Public Class frmAssignPR
         ' Resets the row scroller without RowScroll_ValueChanged moving the markers.
         ignoreThis = True
         If thisQuad = 3 Or thisQuad = 4 Then
+            RowScroll.Maximum = 72
             RowScroll.Value = 36
         Else
+            If RowScroll.Maximum > 36 Then RowScroll.Maximum = 36
             RowScroll.Value = 1
         End If
         RowLbl.Text = "Row Number: " & CStr(RowScroll.Value)
@@ -448,6 +450,8 @@ Public Class frmAssignPR
                 ' pressed.
                 If thisQuad = 1 Then
                     paintASeat(rsLocal.Tables(0).Rows(theLastX).Item("KnownAs").ToString, newX)
+                Else
+                    ctlImage(newX).Tag = CStr(IIf(u.IndexOf("$ADA$") <> -1, "N3", IIf(u.IndexOf("$OBS$") <> -1, "N8", "N0")))
                 End If
 
                 ctlImage(newX).KnownAs = CStr(rsLocal.Tables(0).Rows(theLastX).Item("KnownAs"))
@@ -466,6 +470,9 @@ SkipThat:
 
         ' newX is always one past the last seat, so the count becomes the number of seats loaded.
         ctlImageCount -= 1
+        For X = ctlImageCount + 1 To UBound(ctlImage)
+            ctlImage(X).RC = ""
+        Next
         thisQuad = 1
         ImgMagnify.Left = ctlImage(1).Left
         ImgMagnify.Top = ctlImage(1).Top
@@ -475,7 +482,7 @@ SkipThat:
         whichSeat = 1
 
         RowScroll.Minimum = 1
-        ' R is the last row read. The scroller never goes past 36, the rows of one quadrant.
+        ' R is the last row read. In quadrants 1 and 2 the scroller never goes past 36, the rows of one quadrant.
         RowScroll.Maximum = CInt(IIf(R > 36, 36, R))
 
         ignoreThis = True
@@ -499,6 +506,7 @@ SkipThat:
                 TabControl1.SelectedIndex = 4
                 ignoreThis = True
                 ShowNamesList.SelectedIndex = lastIndex
+                ignoreThis = False
                 Exit Sub
             End If
         End If
@@ -788,7 +796,7 @@ SkipThat:
             End If
             If XX <> 1 Then
                 For XX = 1 To ctlImageCount
-                    If ctlImage(X).Tag <> "" Then
+                    If ctlImage(XX).Tag <> "" Then
                         If ctlImage(XX).Tag.Substring(0, 1) = "Y" And XX <> whichSeat Then
                             XXXX = XX
                             Exit For
@@ -970,7 +978,8 @@ SkipThat:
         For X = 1 To ctlImageCount
             sectionID = ctlImage(X).SectionID
             If sectionID = CDbl(sectArray(1)) Then
-                PaintSeat(X, SelectedImage)
+                Dim theRow As Double = Val(ctlImage(X).RC.Substring(1, 3))
+                If CInt(IIf(theRow >= 109, 4, IIf(theRow >= 73, 3, IIf(theRow >= 37, 2, 1)))) = thisQuad Then PaintSeat(X, SelectedImage)
                 ctlImage(X).Tag = "Y" & Mid(ctlImage(X).Tag, 2)
                 ListBox1.Items.Add(CStr(X) & "|" & CStr(X))
             End If
@@ -1012,7 +1021,7 @@ SkipThat:
     'Assign by Row
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         ' Sets the price model on the row picked on the scroller. The row is the quadrant's first
-        ' row plus RowScroll.Value - 1; for example, quadrant 1 with the scroller on 5 gives row
+        ' row plus RowScroll.Value - 1, less 36 in quadrants 3 and 4; for example, quadrant 1 with the scroller on 5 gives row
         ' 5. Only PrModel changes here and nothing is repainted, so the new colours show when the
         ' quadrant is redrawn.
         Dim X As Integer, RR_END As Integer, theLeftButn As Integer
@@ -1029,7 +1038,7 @@ SkipThat:
                 Exit For
             End If
         Next
-        RR_END = CInt(Val(ctlImage(X).RC.Substring(1, 3)) + (RowScroll.Value - 1))
+        RR_END = CInt(Val(ctlImage(X).RC.Substring(1, 3)) + (RowScroll.Value - 1) - CInt(IIf(thisQuad = 3 Or thisQuad = 4, 36, 0)))
         Do While Val(ctlImage(X).RC.Substring(1, 3)) < RR_END
             X += 1
         Loop
@@ -1074,7 +1083,7 @@ SkipThat:
                 Exit For
             End If
         Next
-        RR_END = CInt(Val(ctlImage(X).RC.Substring(1, 3)) + (RowScroll.Value - 1))
+        RR_END = CInt(Val(ctlImage(X).RC.Substring(1, 3)) + (RowScroll.Value - 1) - CInt(IIf(thisQuad = 3 Or thisQuad = 4, 36, 0)))
         Do While Val(ctlImage(X).RC.Substring(1, 3)) < RR_END
             X += 1
         Loop
@@ -1278,6 +1287,7 @@ SkipThat:
             rsLocal = theDBClass.getDataset(1, SC_showNameArray(0), "")
             If theDBClass.DBErrorString <> "" Then
                 MsgBox("There was an error retrieving the show table: " & SC_showNameArray(0) & theDBClass.DBErrorString, MsgBoxStyle.Information, "Sorry")
+                Me.Cursor = Cursors.Default
                 Exit Sub
             End If
             If Not (rsLocal Is Nothing) Then
