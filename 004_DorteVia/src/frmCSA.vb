@@ -24,7 +24,7 @@ Public Class frmCSA
         ' Defaults to DISABLED; only a true useCSA in the first CSA row switches it to ENABLED.
         FDisabled.Checked = True : FEnabled.Checked = False
         ' check the USECSA
-        If CBool(theDataset.Tables(0).Rows(0).Item("useCSA")) Then
+        If theDataset.Tables(0).Rows.Count > 0 AndAlso CBool(theDataset.Tables(0).Rows(0).Item("useCSA")) Then
             FDisabled.Checked = False : FEnabled.Checked = True
         End If
 
