@@ -91,7 +91,7 @@ Partial Public Class frmCoupons
         If ActiveOpt1.Checked = True Then
 
             ds = theDBClass.getGlbDataset("\MT_DBases\Coupons.mdb", _
-                                                "Select * FROM [theCoupons] WHERE [CouponActive]=True and #" & Now & "# < [couponExpires] and [Project]='" & thisProject & ".mdb'")
+                                                "Select * FROM [theCoupons] WHERE [CouponActive]=True and #" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# < [couponExpires] and [Project]='" & thisProject & ".mdb'")
             DeactivateButn.Enabled = True
             ' DeactivateButn_Click chooses between activating and deactivating by comparing this
             ' exact caption text, so the two strings must stay identical.
@@ -110,7 +110,7 @@ Partial Public Class frmCoupons
             DeactivateButn.Enabled = False
 
             ds = theDBClass.getGlbDataset("\MT_DBases\Coupons.mdb", _
-                                                "Select * FROM [theCoupons] WHERE #" & Now & "# > [couponExpires] and [Project]='" & thisProject & ".mdb'")
+                                                "Select * FROM [theCoupons] WHERE #" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# > [couponExpires] and [Project]='" & thisProject & ".mdb'")
         End If
 
         If theDBClass.DBErrorString <> "" Then
@@ -323,9 +323,10 @@ Partial Public Class frmCoupons
                 If Not theDBClass.doExecute("\MT_Dbases\Coupons.mdb", "DELETE * FROM [theCoupons] WHERE [couponID]=" & _
                                              ListBox1.Items(i).ToString.Substring(ListBox1.Items(i).ToString.LastIndexOf("|") + 1)) Then
                     MsgBox("There was an error deleting this Discount Code: " & theDBClass.DBErrorString, MsgBoxStyle.Exclamation, "Sorry")
+                    Exit For
                 End If
-                ' This runs even if deleting the coupon row failed, so its performance rows can be
-                ' removed while the coupon itself remains.
+                ' This runs only once the coupon row has been deleted, so its performance rows
+                ' are removed together with the coupon.
                 If Not theDBClass.doExecute("\MT_Dbases\Coupons.mdb", "DELETE * FROM [thePerfs] WHERE [couponID]=" & _
                                              ListBox1.Items(i).ToString.Substring(ListBox1.Items(i).ToString.LastIndexOf("|") + 1)) Then
                     MsgBox("There was an error deleting the performances from this Discount Code: " & theDBClass.DBErrorString, MsgBoxStyle.Exclamation, "Sorry")
@@ -420,6 +421,7 @@ Partial Public Class frmCoupons
 
         If Not theDBClass.doExecute("\MT_Dbases\Coupons.mdb", ms) Then
             MsgBox("There was an error adding this Discount Code: " & theDBClass.DBErrorString, MsgBoxStyle.Exclamation, "Sorry")
+            Exit Sub
         End If
 
         ' ds is Nothing when the duplicate check found nothing, so the Try absorbs the resulting
@@ -493,13 +495,13 @@ Partial Public Class frmCoupons
             If PerfList.SelectedIndex = i Then Exit For
         Next
         If i = PerfList.Items.Count Then
-            MsgBox("Please select one or more Performances...", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, "Sorry")
+            MsgBox("Please select one or more Performances...", MsgBoxStyle.Exclamation, "Sorry")
             PerfList.Focus()
             Exit Sub
         End If
 
         If ListBox1.SelectedIndex = -1 Then
-            MsgBox("Please select one of the Discount Codes, on left side, to update...", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, "Sorry")
+            MsgBox("Please select one of the Discount Codes, on left side, to update...", MsgBoxStyle.Exclamation, "Sorry")
             ListBox1.Focus()
             Exit Sub
         End If
