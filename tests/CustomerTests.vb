@@ -82,6 +82,7 @@ Public Class CustomerTests
         AddSale("Spring", buyer, "B1", "3/2/2026", "SOLD")
         AddSale("Spring", buyer, "A1", "3/3/2026", "SOLD/CANCEL")
         AddSale("Fall", buyer, "C3", "9/1/2026", "SOLD")
+        Assert.True(theDBClass.doExecute("Projects\Fall.mdb", "UPDATE Financials SET Show='The Importance of Being Earnest', Memo=NULL"))
         Dim dupes = OpenDupes("HISTORIA")
 
         Dim byTime As String() = Nothing, bySeat As String() = Nothing, cardShown = ""
@@ -102,7 +103,7 @@ Public Class CustomerTests
 
         Assert.Equal("4111-1111-1111-1111", cardShown)
         Assert.Contains(byTime, Function(line) line.Contains("FALL.MDB"))
-        Assert.Contains(byTime, Function(line) line.StartsWith("09/01/26 Sold") AndAlso line.Contains("C3"))
+        Assert.Contains(byTime, Function(line) line.StartsWith("09/01/26 Sold") AndAlso line.Contains("C3") AndAlso line.Contains("The Importance of Being Earnest"))
         Dim b1 = Array.FindIndex(byTime, Function(line) line.StartsWith("03/02/26 Sold ") AndAlso line.Contains("B1"))
         Dim a1 = Array.FindIndex(byTime, Function(line) line.StartsWith("03/03/26 SoldCanceled") AndAlso line.Contains("A1"))
         Assert.InRange(b1, 0, a1 - 1)

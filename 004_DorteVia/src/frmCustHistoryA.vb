@@ -86,7 +86,7 @@ Public Class frmCustHistoryA
                                     TStr &= "Refund"
                                 End If
 
-                                If InStr(OBJDS.Tables(0).Rows(X).Item("Memo"), "Reserved") <> 0 Then
+                                If InStr(OBJDS.Tables(0).Rows(X).Item("Memo").ToString(), "Reserved") <> 0 Then
                                     TStr &= "(Rsrvd)"
                                 End If
                                 ' MATH.MAX KEEPS THE PAD FROM GOING NEGATIVE WHEN DATE AND STATUS
@@ -96,11 +96,11 @@ Public Class frmCustHistoryA
                                 TStr &= OBJDS.Tables(0).Rows(X).Item("Seat")
                                 TStr &= Space(40 - TStr.Length)
                                 TStr &= OBJDS.Tables(0).Rows(X).Item("Show")
-                                TStr &= Space(60 - TStr.Length)
+                                TStr &= Space(Math.Max(0, 60 - TStr.Length))
                                 TStr &= OBJDS.Tables(0).Rows(X).Item("Performance")
                                 ' SPACE PADDING ONLY LINES UP BECAUSE LIST1 USES A FIXED-WIDTH
                                 ' FONT; AMOUNT STARTS AT COLUMN 88.
-                                TStr &= Space(AmountOffset - TStr.Length)
+                                TStr &= Space(Math.Max(0, AmountOffset - TStr.Length))
 
                                 ' ROWS WITH PURCHASE CATEGORY -97 SHOW A ZERO SEAT AMOUNT AND SKIP
                                 ' THE DISCOUNT.
@@ -119,7 +119,7 @@ Public Class frmCustHistoryA
 
                                 TStr &= Format(SeatAmt, "currency")
 
-                                TStr &= Space(TotalSaleOffset - TStr.Length)
+                                TStr &= Space(Math.Max(0, TotalSaleOffset - TStr.Length))
                                 TStr &= OBJDS.Tables(0).Rows(X).Item("TotalForSale")
                                 List1.Items.Add(TStr)
 
@@ -140,7 +140,7 @@ Public Class frmCustHistoryA
                                     TStr &= OBJDS.Tables(0).Rows(X).Item("Seat")
                                     TStr &= Space(40 - TStr.Length)
                                     TStr &= OBJDS.Tables(0).Rows(X).Item("Show")
-                                    TStr &= Space(60 - TStr.Length)
+                                    TStr &= Space(Math.Max(0, 60 - TStr.Length))
                                     TStr &= OBJDS.Tables(0).Rows(X).Item("Performance")
                                     List1.Items.Add(TStr)
                                 End If
