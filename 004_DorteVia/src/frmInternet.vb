@@ -158,6 +158,7 @@ Public Class frmInternet
 
         ' OldIndex, not SelectedIndex: when called from the show list handler the selection has
         ' already moved, but PerfList still holds the previous show's performances.
+        If ShowList.Items.Count = 0 Then Exit Sub
         theProjX = CStr(ShowList.Items.Item(OldIndex))
         theProjX = theProjX.Substring(theProjX.IndexOf("[") + 1)
         theProjX = theProjX.Substring(0, theProjX.IndexOf("]")) + ".mdb"
@@ -187,6 +188,11 @@ Public Class frmInternet
 
     Private Sub PerfList_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles PerfList.SelectedIndexChanged
         ' Any selection change in the list counts as an edit.
+        If ignoreThis Then Exit Sub
+        changesMade = True
+    End Sub
+
+    Private Sub PerfList_ItemCheck(ByVal sender As Object, ByVal e As ItemCheckEventArgs) Handles PerfList.ItemCheck
         If ignoreThis Then Exit Sub
         changesMade = True
     End Sub
@@ -347,6 +353,7 @@ Public Class frmInternet
 
             If theDBClass.DBErrorString <> "" Then
                 MsgBox("There was an error retrieving the Show/Performance info: " + Shows + " :" + theDBClass.DBErrorString, MsgBoxStyle.Critical, "Sorry")
+                hitZALVINIAInternetSales.Close()
                 ShowList.SelectedIndex = -1
                 Exit Sub
             End If
@@ -420,7 +427,7 @@ Public Class frmInternet
             ' A show's rows were added together in performance order, so the picked row is its
             ' first remaining one and scanning onward reaches all of them.
             For ir2 = theDateIDX To UBound(theShows)
-                If theINshow = theShows(ir2) Then
+                If theINshow = theShows(ir2) AndAlso theShowListIDs(ir2) = theShowListIDs(theDateIDX) Then
                     If isInternet(ir2) Then countInternetShowImages = countInternetShowImages + 1
                 End If
             Next ir2
@@ -436,7 +443,7 @@ Public Class frmInternet
 
                 For ir2 = theDateIDX To UBound(theShows)
 
-                    If theINshow = theShows(ir2) Then
+                    If theINshow = theShows(ir2) AndAlso theShowListIDs(ir2) = theShowListIDs(theDateIDX) Then
                         If isInternet(ir2) Then
                             hitZALVINIAInternetSales.WriteLine("PERF_DT:" + CStr(thePerfs(ir2)))
                             hitZALVINIAInternetSales.WriteLine("PERF_ID:" + CStr(thePerfIDs(ir2)))
@@ -449,7 +456,7 @@ Public Class frmInternet
                 ' A show with no online performances writes nothing, but its rows are still marked
                 ' so it is not picked again.
                 For ir2 = theDateIDX To UBound(theShows)
-                    If theINshow = theShows(ir2) Then
+                    If theINshow = theShows(ir2) AndAlso theShowListIDs(ir2) = theShowListIDs(theDateIDX) Then
                         thePerfs(ir2) = CDate("10/06/2029")
                     End If
                 Next ir2
@@ -471,6 +478,7 @@ Public Class frmInternet
 
         Catch ex As System.Exception
             MsgBox("There was an error..." + ex.Message + vbCrLf + vbCrLf + "Please Try Again.", MsgBoxStyle.Critical, "Sorry")
+            Exit Sub
         End Try
 
         MsgBox("ZALVINIA Internet Data Files have been Updated!", MsgBoxStyle.Exclamation, "ZALVINIA Internet Sales")
