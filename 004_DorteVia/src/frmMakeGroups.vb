@@ -23,8 +23,9 @@ Public Class frmMakeGroups
         ' Errors are reported through DBErrorString, so it is checked before any table is read.
         If (theDBClass.DBErrorString <> "") Then
             MsgBox("There was an error retrieving the GROUP Info: " & theDBClass.DBErrorString, MsgBoxStyle.Exclamation, "Sorry")
-            ' After a load error the boxes stay empty, and pressing Update would blank all six
-            ' descriptions.
+            ' After a load error the boxes stay empty, so Update is disabled to keep the six
+            ' stored descriptions from being blanked.
+            UpdateSecButn.Enabled = False
             Exit Sub
         Else
             ' With no row in GroupText the boxes stay blank, and Update then changes nothing,
