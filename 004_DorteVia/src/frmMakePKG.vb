@@ -81,7 +81,9 @@ Public Class frmMakePKG
                 Next
             End If
         End If
-        theOrigPlanName = SeatPlanList.Items(0).ToString
+        If SeatPlanList.Items.Count > 0 Then
+            theOrigPlanName = SeatPlanList.Items(0).ToString
+        End If
         AddToPKG.Enabled = False
         If PKGList.Items.Count > 0 Then
             PKGList.SelectedIndex = 0
@@ -182,10 +184,6 @@ Public Class frmMakePKG
                           ByVal e As System.EventArgs) _
                           Handles AddShowButn.Click
 
-        If TheList.Items.Count = 24 Then
-            MsgBox("You have reached the '25 Performances / Package' Limit!", , "Sorry")
-            Exit Sub
-        End If
         If showList.Text = "" Then Exit Sub
         If PerfList.Items.Count = 0 Then Exit Sub
 
@@ -415,6 +413,10 @@ Public Class frmMakePKG
             MsgBox("Please select a performance...", MsgBoxStyle.Information, "Sorry")
             Exit Sub
         End If
+        If TheList.Items.Count >= 25 Then
+            MsgBox("You have reached the '25 Performances / Package' Limit!", , "Sorry")
+            Exit Sub
+        End If
 
         Dim tempArray() As String
         Dim tempString As String
@@ -488,13 +490,13 @@ Public Class frmMakePKG
         Dim theShowName = Me.showList.Text
         Dim tempArray() As String
         tempArray = theShowName.Split("|"c)
-        tempArray(0) = tempArray(0).ToUpper
+        tempArray(0) = tempArray(0).Trim.ToUpper
 
         Dim i As Integer
         Dim tempArray2() As String
 
-        For i = 0 To Me.showList.Items.Count - 1
-            tempArray2 = f4.ShowNamesList.Text.ToString.Split("|"c)
+        For i = 0 To f4.ShowNamesList.Items.Count - 1
+            tempArray2 = f4.ShowNamesList.Items(i).ToString.Split("|"c)
             tempArray2(0) = tempArray2(0).Trim.ToUpper
             If tempArray(0) = tempArray2(0) Then
                 f4.ShowNamesList.SelectedIndex = i
