@@ -131,7 +131,7 @@ Public Class SeatPlanTests
         plan.QuadButn2.PerformClick()
         plan.NumbText.Text = "0"
         plan.DoSeatsButn.PerformClick()
-        Assert.Equal(("2", "$REMOVE$", "R038S001", "Seating For: 5325"), (plan.QLbl.Text, ctlImage(2775).KnownAs, ctlImage(2776).KnownAs, plan.SeatsLbl.Text))
+        Assert.Equal(("2", "$REMOVE$", "R038S076", "Seating For: 5325"), (plan.QLbl.Text, ctlImage(2775).KnownAs, ctlImage(2776).KnownAs, plan.SeatsLbl.Text))
         Dialogs.Run(Sub() plan.ExitButn.PerformClick(), "Yes")
     End Sub
 

@@ -197,6 +197,7 @@ Partial Public Class frmMakeSC
             lBitmap = Nothing
         Catch ex As Exception
         End Try
+        If lGraphics IsNot Nothing Then lGraphics.Dispose()
         lBitmap = New Bitmap(mainPicture.Width, mainPicture.Height)
         lGraphics = Graphics.FromImage(lBitmap)
     End Sub
@@ -248,7 +249,9 @@ Partial Public Class frmMakeSC
     ''' uppercased only on the next keypress.
     ''' </summary>
     Private Sub AisleIndText_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles AisleIndText.KeyPress
+        Dim caretPos As Integer = AisleIndText.SelectionStart
         AisleIndText.Text = AisleIndText.Text.ToUpper
+        AisleIndText.SelectionStart = caretPos
     End Sub
 
     ''' <summary>
@@ -479,13 +482,13 @@ Partial Public Class frmMakeSC
                         PaintSeat(Namenum, ASeatImg)
 
                         ctlImage(Namenum).KnownAs = "R" & Format(j * 36 + i, "000")
-                        sideVal = IIf(j = 2 Or j = 4, 1, 0)
+                        sideVal = IIf(j = 1 Or j = 3, 1, 0)
                         ctlImage(Namenum).KnownAs = ctlImage(Namenum).KnownAs & "S" & Format(sideVal * 75 + RC_Col, "000")
                         ctlImage(Namenum).SectionID = 0
                         ctlImage(Namenum).CustomerID = 0
                         ctlImage(Namenum).PRModel = 0
                         ctlImage(Namenum).RC = "R" & Format(j * 36 + i, "000")
-                        sideVal = IIf(j = 2 Or j = 4, 1, 0)
+                        sideVal = IIf(j = 1 Or j = 3, 1, 0)
                         ctlImage(Namenum).RC = ctlImage(Namenum).RC & "C" & Format(sideVal * 75 + RC_Col, "000")
 
 
@@ -582,10 +585,10 @@ Partial Public Class frmMakeSC
         ' from 1, so a new count can be laid over a fully removed row.
         If ctlImage(workingQuad).KnownAs = "$REMOVE$" Then
             i = 1
+            sectionSeatsWas = IIf(sectionSeatsWas = 1 Or sectionSeatsWas = 3, 1, 0)
             For theSeat = workingQuad To workingQuad + fromSeat
                 ctlImage(theSeat).Tag = "N0"
                 ctlImage(theSeat).KnownAs = "R" & Format(RowScroll.Value, "000")
-                sectionSeatsWas = IIf(sectionSeatsWas = 2 Or sectionSeatsWas = 4, 1, 0)
                 ctlImage(theSeat).KnownAs = ctlImage(theSeat).KnownAs & "S" & Format(sectionSeatsWas * 75 + i, "000")
                 PaintSeat(theSeat, ASeatImg)
                 i += 1
