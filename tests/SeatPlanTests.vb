@@ -80,6 +80,7 @@ Public Class SeatPlanTests
         plan.StartWithText.Text = "A1"
         Dialogs.Run(Sub() plan.GOButn.PerformClick(), "OK")
         plan.TabControl1.SelectedIndex = 5
+        Assert.Single(Dialogs.Run(Sub() plan.SaveWorkButn.PerformClick()))
         Dim said = Dialogs.Run(Sub() plan.SaveWorkButn.PerformClick(), "a/b", "OK", name)
         Assert.StartsWith("Please do not use any of these", said(1).Text)
         Assert.Equal("This Seating Plan (" & name & ") Has Been Saved!", said.Last().Text)

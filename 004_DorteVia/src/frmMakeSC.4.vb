@@ -9,7 +9,7 @@ Partial Public Class frmMakeSC
     ''' </summary>
     Private Sub AssignKnownAsButn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AssignKnownAsButn.Click
 
-        If IsNumeric(KnownAsText.Text.Substring(0, 1)) Then
+        If KnownAsText.Text.Length = 0 OrElse IsNumeric(KnownAsText.Text.Substring(0, 1)) Then
 
             MsgBox("The seat designator MUST BEGIN with a letter, i.e. 'A101'" & vbCrLf & vbCrLf & KnownAsText.Text & " is illegal", MsgBoxStyle.Critical, "Sorry")
             KnownAsText.Focus()
@@ -56,9 +56,9 @@ Partial Public Class frmMakeSC
                 Else
                     If Me.ThenGoOptL.Checked Then
                         whichSeat -= 1
-                        ' Stops when the neighbour sits lower on the form, which marks the end of
-                        ' the row.
-                        If ctlImage(whichSeat).Top > ctlImage(idx).Top Then
+                        ' Stops when the neighbour sits on another line of the form, which marks
+                        ' the end of the row.
+                        If ctlImage(whichSeat).Top <> ctlImage(idx).Top Then
                             Exit Sub
                         End If
                     Else
@@ -142,8 +142,8 @@ Partial Public Class frmMakeSC
     ''' Sets the aisle of the selected type 0 and type 3 seats; other seats stay selected.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        ' Exactly one character is accepted, and it must not be a digit.
-        If AisleIndText.Text.Length <> 1 OrElse IsNumeric(AisleIndText.Text) Then
+        ' Exactly one character is accepted, and it must be a letter from A to Z, in either case.
+        If AisleIndText.Text.Length <> 1 OrElse IsNumeric(AisleIndText.Text) OrElse Asc(UCase(AisleIndText.Text)) < 65 OrElse Asc(UCase(AisleIndText.Text)) > 90 Then
 
             MsgBox("Please use an Aisle Indicator like, 'A', 'B', 'C', or 'D'...", MsgBoxStyle.Information, "Sorry")
             Exit Sub
@@ -183,9 +183,9 @@ Partial Public Class frmMakeSC
         Me.Cursor = Cursors.WaitCursor
         idx = 1
 
-        ' Checks indexes 1 to 2700 (36 rows of 75) for a leading digit before anything is written.
-        ' The first offender is shown selected on tab 3.
-        For k = 1 To 36
+        ' Checks every seat, 2700 per level (36 rows of 75), for a leading digit before anything
+        ' is written. The first offender is shown selected on tab 3.
+        For k = 1 To 36 * (TotCap.SelectedIndex + 1)
             For i = 1 To 75
                 If IsNumeric(ctlImage(idx).KnownAs.Substring(0, 1)) Then
                     MsgBox("The seat designator MUST BEGIN with a letter, i.e. 'A101'" & vbCrLf & vbCrLf & ctlImage(idx).KnownAs & " is illegal", MsgBoxStyle.Critical, "Sorry")
@@ -242,6 +242,10 @@ Partial Public Class frmMakeSC
             End If
             While True
                 seat_plan_name = InputBox("Please enter a 'Seating Plan Name' for this plan...")
+                If seat_plan_name = "" Then
+                    Me.Cursor = Cursors.Default
+                    Exit Sub
+                End If
                 If Not NoneOfTheseChars(seat_plan_name) Then
                     MsgBox("Please do not use any of these {double-quote}, {single-quote}, ?, %, /, \,{semi-colon},{period},|,!,{comma} in the SEATING PLAN NAME", MsgBoxStyle.Information, "Sorry")
                     Continue While
@@ -292,9 +296,6 @@ Partial Public Class frmMakeSC
                     If Not m_dictionary.ContainsKey(ctlImage(idx).KnownAs) Then
                         If ctlImage(idx).KnownAs = "$REMOVE$" Then
                         Else
-                            If ctlImage(idx).KnownAs = "$ADA$Q107" Then
-                                MsgBox("hi")
-                            End If
                             m_dictionary.Add(ctlImage(idx).KnownAs, ctlImage(idx).RC)
                         End If
                         ' Record layout is RC|KnownAs|0|0|0|0|prModel|SectionID, eight fields read
