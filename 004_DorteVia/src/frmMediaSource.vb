@@ -62,7 +62,7 @@ Public Class frmMediaSource
 
         'retrieve data
         Dim Dset As New DataSet
-        ' The table must hold at least 11 rows. Row 0 fills the headings and rows 1-10 fill the
+        ' The table normally holds 11 rows. Row 0 fills the headings and rows 1-10 fill the
         ' data rows, matched by position in [ID] order.
         Dset = theDBClass.getDatasetSubset(1, "SELECT * FROM [MediaSources] ORDER BY [ID]", "")
         'display form
@@ -73,7 +73,7 @@ Public Class frmMediaSource
             For n = 0 To 9
                 GridText(n).Text = Dset.Tables(0).Rows(0).Item("MediaSource" & n + 1)
             Next n
-            For n = 1 To 10
+            For n = 1 To Math.Min(10, Dset.Tables(0).Rows.Count - 1)
                 For ind = 0 To 9
                     GridText((n * 10) + ind).Text = Dset.Tables(0).Rows(n).Item("MediaSource" & (ind + 1))
                     ' got10 is set on the first pass, so only box 10 is ever tested. If box 10 is
@@ -231,9 +231,9 @@ TryAgain:
             For n = 0 To 9
                 Sqq = Sqq & "[MediaSource" & (n + 1) & "]= ?" & IIf(n = 9, "", ", ")
             Next n
-            ' Loading maps rows by position in [ID] order, but saving targets IDs 1-11. The two
-            ' agree only when the IDs are exactly 1-11.
-            Sqq = Sqq & " WHERE [ID]=1"
+            ' Loading maps rows by position in [ID] order, and saving targets the [ID] of the row
+            ' at the same position.
+            Sqq = Sqq & " WHERE [ID]=" & Dset.Tables(0).Rows(0).Item("ID")
             cmd = New OleDb.OleDbCommand(Sqq, theDBClass.ProjectDBConn)
             For n = 0 To 9
                 cmd.Parameters.AddWithValue("?", GridText(n).Text)
@@ -253,7 +253,7 @@ TryAgain:
                 Next ind
                 ' This drops the trailing ", " left by the loop.
                 Sqq = Sqq.Substring(0, Sqq.Length - 2)
-                Sqq = Sqq & " WHERE [ID]=" & n + 1
+                Sqq = Sqq & " WHERE [ID]=" & If(n < Dset.Tables(0).Rows.Count, Dset.Tables(0).Rows(n).Item("ID"), n + 1)
                 cmd = New OleDb.OleDbCommand(Sqq, theDBClass.ProjectDBConn)
                 For ind = 0 To 9
                     cmd.Parameters.AddWithValue("?", GridText((n * 10) + ind).Text)
