@@ -46,6 +46,8 @@ Public Class frmPickProject
             thisProject = ListBox1.Items(ListBox1.SelectedIndex)
             frmMain.Form.mnuShows.Enabled = True
 
+        Else
+            Exit Sub
         End If
 
         'Reconnect Directly to this PROJECTS.MDB file 
