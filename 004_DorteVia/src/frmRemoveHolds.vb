@@ -75,7 +75,7 @@ Public Class frmRemoveHolds
                             linestr = shownum.Substring(0, IIf(shownum.Length > 17, 17, shownum.Length))
                             linestr = linestr & Space(18 - Len(linestr))
                             linestr = linestr & dsinside.Tables(0).Rows(j).Item("Performances")
-                            linestr = linestr & Space(57 - Len(linestr))
+                            linestr = Microsoft.VisualBasic.Left(linestr & Space(57), 57)
                             linestr = linestr & ds2.Tables(0).Rows(k).Item("KnownAs")
                             ' The 100 spaces push the PerfID out of the visible width. The bar
                             ' lets OKButn split it back off.
@@ -126,6 +126,10 @@ Public Class frmRemoveHolds
                 ' Only rows still at -9 are reset to 0, so a seat whose category changed since
                 ' loading is left alone.
                 theDBClass.doProjectExecute("UPDATE [" + tableName.Replace("]", "]]") + "] SET [PurchCategory]=0 WHERE [PurchCategory]=-9 and [KnownAs]='" + PerfID.Replace("'", "''") + "'")
+                If theDBClass.DBErrorString <> "" Then
+                    MsgBox("There was an error clearing a TEMP HOLD: " + theDBClass.DBErrorString, MsgBoxStyle.Critical, "Sorry")
+                    Exit Sub
+                End If
                 j = True
             End If
         Next i
