@@ -66,6 +66,8 @@ Public Class frmSections
 
 
     Private Sub DelSecButn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DelSecButn.Click
+        If sectionList.SelectedItem Is Nothing Then Exit Sub
+
         Dim answer As System.Windows.Forms.DialogResult = CType(MsgBox("You are about to remove all references to this section name: " & sectionList.SelectedItem & "...ARE YOU SURE?", MsgBoxStyle.YesNo, "REMOVE A SECTION NAME"), System.Windows.Forms.DialogResult)
         ' Only an explicit No aborts. The MsgBoxResult values for Yes and No match DialogResult,
         ' so the CType keeps them.
