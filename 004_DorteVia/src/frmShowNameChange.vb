@@ -148,6 +148,9 @@ Public Class frmShowNameChange
         ' the first copy and drop.
         If theDBClass.DBErrorString <> "" Then
             MsgBox("There was an error retrieving " + newNametext.Text + ": " + theDBClass.DBErrorString, MsgBoxStyle.Information, "Sorry")
+            GOButn.Enabled = True
+            Cursor = Cursors.Default
+            ProgressBar1.Visible = False
             Exit Sub
         End If
         ' With no performances, only the [Show] column of [financials] is updated.
