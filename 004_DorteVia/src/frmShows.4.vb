@@ -50,9 +50,14 @@ Partial Public Class frmShows
 
         Dim theRightNow As Date
 
-        ' The template entry must contain "|" with a numeric template ID after it, or the split or
-        ' CInt throws.
+        ' The template entry must contain "|" with a numeric template ID after it, and a
+        ' performance must be listed, or no proof is built.
         textParts = theTicketTemplate.Split("|"c)
+        If textParts.Length < 2 OrElse Not IsNumeric(textParts(1).Trim()) OrElse Me.PerfList.Items.Count = 0 Then
+            MsgBox("Please select a ticket template and a performance...", MsgBoxStyle.Information, "Sorry")
+            Me.Enabled = True
+            Exit Sub
+        End If
         theTicketImageID = CInt(textParts(1).Trim())
         theRow = -1
         theRightNow = Now
@@ -125,7 +130,7 @@ Partial Public Class frmShows
         thisPrRS = New DataSet
         ' General admission is looked up for the chosen performance's date and time in the venue's
         ' own table.
-        thisPrRS = theDBClass.getDatasetSubset(1, "SELECT [GeneralAdmission] FROM [" & thisPerfVenue & "] WHERE [Performances]=#" & CStr(CDate(thePerfString.Substring(4))) & "#", "")
+        thisPrRS = theDBClass.getDatasetSubset(1, "SELECT [GeneralAdmission] FROM [" & thisPerfVenue & "] WHERE [Performances]=#" & CDate(thePerfString.Substring(4)).ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#", "")
         If theDBClass.DBErrorString <> "" Then
             MsgBox("There was an error retrieving the GENERAL_ADMIN: " & theDBClass.DBErrorString, MsgBoxStyle.Information, "Sorry")
             Me.Enabled = True
