@@ -16,6 +16,10 @@ Partial Public Class frmTicketEditor
         PictureBox1.Visible = False
         For i As Integer = 0 To theObjectCount
             Me.Controls.Remove(aTextObject(i))
+            If aTextObject(i) IsNot Nothing Then
+                If aTextObject(i).ContextMenu IsNot Nothing Then aTextObject(i).ContextMenu.Dispose()
+                aTextObject(i).Dispose()
+            End If
         Next
 
         theObjectCount = 0
@@ -35,6 +39,8 @@ Partial Public Class frmTicketEditor
         Else
             WidthText.Text = theRecordSet.Tables(0).Rows(0).Item("Width")
             HeightText.Text = theRecordSet.Tables(0).Rows(0).Item("Height")
+            txtMargLEFT.Text = ""
+            txtMargTOP.Text = ""
             Try
                 txtMargLEFT.Text = theRecordSet.Tables(0).Rows(0).Item("LeftMargin")
                 txtMargTOP.Text = theRecordSet.Tables(0).Rows(0).Item("TopMargin")
@@ -252,6 +258,7 @@ Partial Public Class frmTicketEditor
         Dim SelectedName As String
 Retry:
         aName = InputBox("Enter a name for this ticket design", "New Ticket Template")
+        If Trim(aName) = "" Then Exit Sub
 
         SelectedName = aName
         ' The name is quoted straight into the INSERT below, so the prompt repeats until
@@ -261,6 +268,10 @@ Retry:
             GoTo Retry
         End If
         theDBClass.doExecute("MT_DBases\Tickets.mdb", "INSERT INTO [TTemplateIDs] ([Width],[Height],[TicketTemplateName]) VALUES (" & Val(WidthText.Text) & ", " & Val(HeightText.Text) & ",'" & (aName) & "')")
+        If theDBClass.DBErrorString <> "" Then
+            MsgBox("There was an error adding a new ticket template ID: " & theDBClass.DBErrorString, MsgBoxStyle.OKOnly + MsgBoxStyle.Critical, "Sorry")
+            Exit Sub
+        End If
 
         theRecordSet = New DataSet
         ' Max(anID) is taken as the ID of the row inserted just above, so nothing else may insert
@@ -303,7 +314,9 @@ Retry:
         If IO.File.Exists(TicketEditorImageName) Then
             ' Image.FromFile keeps the file locked while the image is in use. If the dialog leaves
             ' no existing file, the current image stays.
+            Dim oldImage As Image = PictureBox1.Image
             PictureBox1.Image = Image.FromFile(TicketEditorImageName)
+            If oldImage IsNot Nothing Then oldImage.Dispose()
         End If
 
     End Sub
@@ -312,6 +325,7 @@ Retry:
         ' Both size boxes share this handler. It waits until both hold text and does nothing while
         ' formLoad is set.
         If txtIMGWidth.Text = "" Or txtIMGHeight.Text = "" Or formLoad Then Exit Sub
+        If Not IsNumeric(txtIMGWidth.Text) Or Not IsNumeric(txtIMGHeight.Text) Then Exit Sub
         doImageSizeUpdate(CDbl(txtIMGWidth.Text), CDbl(txtIMGHeight.Text))
         PictureBox1.Width = CInt(txtIMGWidth.Text)
         PictureBox1.Height = CInt(txtIMGHeight.Text)
