@@ -54,8 +54,15 @@ Public Class frmValidateCust
         End Try
 
         ' File.Copy does not overwrite. If the old Report.mdb could not be deleted above (for
-        ' example, because it is locked), this line throws.
-        IO.File.Copy(driveMap & "\MT_DBases\MT_Report.mdb", Application.StartupPath & "\Reports\Report.mdb")
+        ' example, because it is locked), the copy fails and the report stops here.
+        Try
+            IO.File.Copy(driveMap & "\MT_DBases\MT_Report.mdb", Application.StartupPath & "\Reports\Report.mdb")
+        Catch ex As Exception
+            MsgBox("There was an error preparing the report file: " & ex.Message, MsgBoxStyle.Information, "Sorry")
+            ViewPro1.EndDoc()
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End Try
 
         Dim adoCommand As New OleDb.OleDbCommand
 
@@ -84,6 +91,8 @@ Public Class frmValidateCust
         If theDBClass.DBErrorString <> "" Then
             MsgBox("There was an error retrieving the THE_CUSTOMERs: " & theDBClass.DBErrorString, MsgBoxStyle.Information, _
             "Sorry")
+            theDBClass.CloseGlbDB()
+            ViewPro1.EndDoc()
             Me.Cursor = Cursors.Default
             Exit Sub
         End If
