@@ -33,6 +33,7 @@ Public Class frmVerisign
     Private Sub SaveButn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveButn.Click
         ' Clears every row so only the record inserted below remains; loading reads only the first
         ' row.
+        Dim rsOldInfo As DataSet = theDBClass.getDataset(0, "Verisign", "")
         theDBClass.doCustomerExecute("DELETE FROM VERISIGN")
         Dim encryptor As New cypher
         ' Val takes the leading number: "443abc" stores 443, and a blank or non-numeric port
@@ -48,8 +49,27 @@ Public Class frmVerisign
             Me.Close()
             Me.Dispose()
         Else
-            MsgBox("There was an error trying to update the Credit Card Authorization info into the database... : " & theDBClass.DBErrorString, MsgBoxStyle.Critical, "Sorry")
+            Dim errText As String = theDBClass.DBErrorString
+            RestoreVerisignRows(rsOldInfo)
+            MsgBox("There was an error trying to update the Credit Card Authorization info into the database... : " & errText, MsgBoxStyle.Critical, "Sorry")
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Writes back the rows that were stored before the save, as they were read.
+    ''' </summary>
+    Private Sub RestoreVerisignRows(ByVal rsOldInfo As DataSet)
+        If rsOldInfo Is Nothing Then Exit Sub
+        For Each oldRow As DataRow In rsOldInfo.Tables(0).Rows
+            Dim restoreCommand As New OleDb.OleDbCommand("INSERT INTO VERISIGN ([hostname], [hostPortNum], [PWD], [USER], [PARTNER]) VALUES (?, ?, ?, ?, ?)", theDBClass.CustomerDBConn)
+            For Each column As String In New String() {"hostName", "hostPortNum", "PWD", "USER", "PARTNER"}
+                restoreCommand.Parameters.AddWithValue("?", oldRow.Item(column))
+            Next
+            Try
+                restoreCommand.ExecuteNonQuery()
+            Catch ex As Exception
+            End Try
+        Next
     End Sub
 
 End Class
