@@ -85,7 +85,7 @@ Public Class frmLoginAdmin
             ' Apostrophes in the name are doubled to keep the SQL literal intact, so O'Neil is
             ' stored as 'O''Neil'.
             theDBClass.doTransaction("INSERT INTO [Transactions] ([Timestamp],[TransType], [LoginLevel], [LoginName] ) " & _
-                "VALUES (#" & Now() & "#, 'LogIn', '" & level & "','" & Replace(glbLoginName, "'", "''") & "');")
+                "VALUES (#" & Now().ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#, 'LogIn', '" & level & "','" & Replace(glbLoginName, "'", "''") & "');")
         End If
 
         ' The internet sales menu stays enabled only if both paths are set and the sales path

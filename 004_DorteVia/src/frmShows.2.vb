@@ -221,7 +221,7 @@ Partial Public Class frmShows
         If (newStr(1) = 1) Then
             theDBClass.doProjectExecute("UPDATE theShows SET [ShowTicketTemplateID]=" & temp & ", [ShowTicketName]='" & TicketNameText.Text.Replace("'", "''") & "' WHERE [theShows]='" & thisShowsName & "_1'")
             theDBClass.doProjectExecute("UPDATE theShows SET [ShowTicketField1]='" & SSTF1.Text.Replace("'", "''") & "',[ShowTicketField2]='" & SSTF2.Text.Replace("'", "''") & "', [ShowTicketField3]='" & SSTF3.Text.Replace("'", "''") & "', [ShowTicketField4]='" & SSTF4.Text.Replace("'", "''") & "' WHERE [theShows]='" & thisShowsName & "_1'")
-            theDBClass.doProjectExecute("UPDATE theShows SET [GoesOnSale]=#" & CDate(GoOnSaleText.Text) & "# WHERE [theShows]='" & thisShowsName & "_1'")
+            theDBClass.doProjectExecute("UPDATE theShows SET [GoesOnSale]=#" & CDate(GoOnSaleText.Text).ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# WHERE [theShows]='" & thisShowsName & "_1'")
             theDBClass.doProjectExecute("UPDATE theShows SET [useALWAYSFEE]=" & AlwaysOptionE.Checked & " WHERE [theShows]='" & thisShowsName & "_1'")
             theDBClass.doProjectExecute("UPDATE theShows SET [InternetLine1]='" & txtIntDispL1.Text.Replace("'", "''") & "' WHERE [theShows]='" & thisShowsName & "_1'")
             theDBClass.doProjectExecute("UPDATE theShows SET [InternetLine2]='" & txtIntDispL2.Text.Replace("'", "''") & "' WHERE [theShows]='" & thisShowsName & "_1'")
@@ -231,7 +231,7 @@ Partial Public Class frmShows
         Else
             theDBClass.doProjectExecute("UPDATE theShows SET [ShowTicketTemplateID]=" & temp & ", [ShowTicketName]='" & TicketNameText.Text.Replace("'", "''") & "' WHERE [theShows]='" & thisShowsName & "_0'")
             theDBClass.doProjectExecute("UPDATE theShows SET [ShowTicketField1]='" & SSTF1.Text.Replace("'", "''") & "',[ShowTicketField2]='" & SSTF2.Text.Replace("'", "''") & "', [ShowTicketField3]='" & SSTF3.Text.Replace("'", "''") & "', [ShowTicketField4]='" & SSTF4.Text.Replace("'", "''") & "' WHERE [theShows]='" & thisShowsName & "_0'")
-            theDBClass.doProjectExecute("UPDATE theShows SET [GoesOnSale]=#" & CDate(GoOnSaleText.Text) & "# WHERE [theShows]='" & thisShowsName & "_0'")
+            theDBClass.doProjectExecute("UPDATE theShows SET [GoesOnSale]=#" & CDate(GoOnSaleText.Text).ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# WHERE [theShows]='" & thisShowsName & "_0'")
             theDBClass.doProjectExecute("UPDATE theShows SET [useALWAYSFEE]=" & AlwaysOptionE.Checked & " WHERE [theShows]='" & thisShowsName & "_0'")
             theDBClass.doProjectExecute("UPDATE theShows SET [InternetLine1]='" & txtIntDispL1.Text.Replace("'", "''") & "' WHERE [theShows]='" & thisShowsName & "_0'")
             theDBClass.doProjectExecute("UPDATE theShows SET [InternetLine2]='" & txtIntDispL2.Text.Replace("'", "''") & "' WHERE [theShows]='" & thisShowsName & "_0'")

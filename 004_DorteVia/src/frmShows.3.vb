@@ -25,7 +25,7 @@ Partial Public Class frmShows
         AddPerfButn.Enabled = False
         ' --------------------------------  NEW PERFORMANCE RECORD ------------------------------------
         theDBClass.doProjectExecute("INSERT INTO [" & thisShowsName & "] ([Performances],[GeneralAdmission])" & _
-                                " VALUES (#" & CDate(PerfDateAdd.Text & " " & PerfTimeAdd.Text) & "#, " & ADDGAChk.Checked & ")")
+                                " VALUES (#" & CDate(PerfDateAdd.Text & " " & PerfTimeAdd.Text).ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#, " & ADDGAChk.Checked & ")")
         ' --------------------------------  GET NEW NUMBER ----------------------------------
         Dim theDS = New DataSet
         theDS = theDBClass.getDatasetSubset(1, "SELECT MAX(PerfID) as theMAX FROM [" & thisShowsName & "]", "")
@@ -187,7 +187,7 @@ Partial Public Class frmShows
                                 "[InternetLine1], [InternetLine2], [InternetGroup1], [InternetGroup2], [InternetGroup3]) " & _
                                 "VALUES ('" & AddNewShowtextBox.Text & "_0', '" & TicketNameText.Text & "', '" & _
                                 theStr(1) & "', '" & SeatPlanList.Text.Replace("'", "''") & "', " & "'" & SSTF1.Text & "', " & _
-                                "'" & SSTF2.Text & "', '" & SSTF3.Text & "', '" & SSTF4.Text & "', #" & CDate(GoOnSaleText.Text) & "#, " & _
+                                "'" & SSTF2.Text & "', '" & SSTF3.Text & "', '" & SSTF4.Text & "', #" & CDate(GoOnSaleText.Text).ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#, " & _
                                 AlwaysOptionE.Checked & ",'" & txtIntDispL1.Text.Replace("'", "''") & "','" & txtIntDispL2.Text.Replace("'", "''") & "','" & _
                                 txtShowGroup1.Text.Replace("'", "") & "','" & txtShowGroup2.Text.Replace("'", "") & _
                                 "','" & txtShowGroup3.Text.Replace("'", "") & "')")

@@ -157,7 +157,7 @@ Partial Public Class frmTicketEditor
 			theDS = New System.Data.DataSet
 			' The performance is matched with # date delimiters. CStr(CDate(...)) writes the date
 			' in the current culture's format.
-			theDS = theDBClass.getDatasetSubset(1, "SELECT [GeneralAdmission] FROM [" & theShowName_D & "] WHERE [Performances]=#" & CStr(CDate(theDateDescription.Substring(4))) & "#", "")
+			theDS = theDBClass.getDatasetSubset(1, "SELECT [GeneralAdmission] FROM [" & theShowName_D & "] WHERE [Performances]=#" & CDate(theDateDescription.Substring(4)).ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#", "")
 			If theDBClass.DBErrorString <> "" Then
 				MsgBox("There was an error retrieving the GENERAL_ADMIN: " & theDBClass.DBErrorString, MsgBoxStyle.Information, "Sorry")
 				Exit Sub
