@@ -3,7 +3,7 @@ Imports DorteVia
 
 ''' <summary>
 ''' Class fixture (<c>Implements IClassFixture(Of DorteViaData)</c>) for tests of DorteVia: copies the data
-''' folder the build made beside the tests (data/, see 004_DorteVia/DorteViaData.targets) to a fresh temp
+''' folder the build made beside the tests (data/, see DorteVia/DorteViaData.targets) to a fresh temp
 ''' <see cref="Folder"/>, writes DorteVia.config where Init reads it with its paths pointing at that copy,
 ''' runs DorteVia's Init (config read, Customer and Transactions databases opened), and deletes the copy after.
 ''' </summary>
