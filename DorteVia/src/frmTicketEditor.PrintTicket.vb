@@ -15,7 +15,7 @@ Partial Public Class frmTicketEditor
 		Dim thePrintString As String
 		Dim thePointerPosition As Integer
 		Dim theNext As Integer
-		Dim thePointSize As Double
+		Dim theObjectType As Double
 
 		Dim theLen As Integer
 		Dim theX As Integer
@@ -258,9 +258,9 @@ Partial Public Class frmTicketEditor
 			thePrintString = ""
 
 			ViewPro1.TextAngle = 0
-			thePointSize = Val(SVAL(1))
-			Select Case thePointSize
-				Case 26 ' THIS IS THE BarCode ITEM
+			theObjectType = Val(SVAL(1))
+			Select Case theObjectType
+				Case objTypeBarCode ' THIS IS THE BarCode ITEM
 
 					ViewPro1.FontName = 15
 					ViewPro1.SetCustomFontName("FREE 3 of 9")
@@ -291,16 +291,16 @@ Partial Public Class frmTicketEditor
 						ViewPro1.Text = thePrintString
 					Next
 				Case Else
-					Select Case thePointSize
-						Case 12
+					Select Case theObjectType
+						Case objTypeTextBox
 							thePrintString = aTextObject(theI).Text
-						Case 27
+						Case objTypePKGTextBox
 							thePrintString = aTextObject(theI).Text
-						Case 1
+						Case objTypeShowName
 							thePrintString = theShowTicketName
-						Case 2
+						Case objTypePerformanceDate
 							thePrintString = Format(CDate(theDateDescription.Substring(4)), "dddd, MMMM d, yyyy")
-						Case 3
+						Case objTypeSeat
 							thePrintString = TEMPLATE_ID
 
 							If isGENERAL_ADMISSION = True Then
@@ -353,25 +353,25 @@ Partial Public Class frmTicketEditor
 									End If
 								End If
 							End If
-						Case 4
+						Case objTypePerformanceTime
 							' The last 8 characters hold the time: "08:00 PM" from the dummy
 							' value, " 08:00PM" from a stored performance.
 							thePrintString = Format(CDate(theDateDescription.Substring(theDateDescription.Length - 8)), "h:mmtt")
-						Case 5
+						Case objTypeTheaterSection
 							thePrintString = theSectionDescription
-						Case 6
+						Case objTypeTicketAmount
 							thePrintString = theDBClass.GetCurrencySymbol & Format(CDbl(theString), "0.00")
-						Case 28 '$PKG.$$ THIS IS THE ITEM LABEL FOR PACKAGE ITEMS ONLY...
+						Case objTypePKGAllocAmt '$PKG.$$ THIS IS THE ITEM LABEL FOR PACKAGE ITEMS ONLY...
 							thePrintString = "$PKG.$$"
-						Case 23 '$SVC THIS IS THE ITEM LABEL FOR PACKAGE ITEMS WITH SERVICES ONLY...
+						Case objTypeServiceCharge '$SVC THIS IS THE ITEM LABEL FOR PACKAGE ITEMS WITH SERVICES ONLY...
 							thePrintString = "$SVC"
-						Case 7
+						Case objTypeCustName
 							thePrintString = theNAME
-						Case 8
+						Case objTypeCustAddr1
 							thePrintString = theADDRESS1
-						Case 9
+						Case objTypeCustAddr2
 							thePrintString = theADDRESS2
-						Case 10
+						Case objTypeCustCityState
 							thePrintString = theCITY_STATE
 							' A city/state longer than 17 characters, whose last space lies past
 							' index 16, is printed as the text from index 17 on plus its final two
@@ -382,19 +382,19 @@ Partial Public Class frmTicketEditor
 									thePrintString = thePrintString.Substring(17) & " " & thePrintString.Substring(thePrintString.Length - 2)
 								End If
 							End If
-						Case 11
+						Case objTypeCustZip
 							thePrintString = theZIP
-						Case 14
+						Case objTypeCardNumber
 							thePrintString = "0000-0000-0000-0000"
-						Case 15
+						Case objTypeThisIsYourReceipt
 							thePrintString = "This Is Your Receipt"
-						Case 16
+						Case objTypePrModelDesc
 							thePrintString = thePriceModelDescription
-						Case 25
+						Case objTypePrCatDesc
 							thePrintString = tempCustomerDescription
-						Case 13
+						Case objTypeAisleIndicator
 							thePrintString = thetype
-						Case 18
+						Case objTypeSFT1
 							'ShowTicketField1
 							theDS = New System.Data.DataSet
 							' Fields 18 to 21 are queried again for each text box that uses them.
@@ -412,7 +412,7 @@ Partial Public Class frmTicketEditor
 									End If
 								End If
 							End If
-						Case 19
+						Case objTypeSFT2
 							'ShowTicketField2
 							theDS = New System.Data.DataSet
 							theDS = theDBClass.getDatasetSubset(1, "SELECT [ShowTicketField2] FROM [theShows] WHERE [ShowID]=" & theShowID, "")
@@ -429,7 +429,7 @@ Partial Public Class frmTicketEditor
 									End If
 								End If
 							End If
-						Case 20
+						Case objTypeSFT3
 							'ShowTicketField3
 							theDS = New System.Data.DataSet
 							theDS = theDBClass.getDatasetSubset(1, "SELECT [ShowTicketField3] FROM [theShows] WHERE [ShowID]=" & theShowID, "")
@@ -446,7 +446,7 @@ Partial Public Class frmTicketEditor
 									End If
 								End If
 							End If
-						Case 21
+						Case objTypeSFT4
 							'ShowTicketField4
 							theDS = New System.Data.DataSet
 							theDS = theDBClass.getDatasetSubset(1, "SELECT [ShowTicketField4] FROM [theShows] WHERE [ShowID]=" & theShowID, "")
@@ -464,10 +464,10 @@ Partial Public Class frmTicketEditor
 								End If
 							End If
 						' Prints the performance date as MM/dd/yyyy.
-						Case 17
+						Case objTypePerfDateShort
 							'"CURRENT DATE"
 							thePrintString = Format(CDate(theDateDescription.Substring(4)), "MM/dd/yyyy")
-						Case 22
+						Case objTypeLastNameOnly
 							thePrintString = "Bloe"
 					End Select
 

@@ -67,7 +67,7 @@ Partial Public Class frmTicketEditor
             For nn As Integer = 0 To NewSet.Tables(0).Rows.Count - 1
                 ' Type 24 is the image and goes to the single PictureBox1, so if several rows have
                 ' type 24 the last one wins. Every other type becomes a TextBox.
-                If NewSet.Tables(0).Rows(nn).Item("objTypeID") = 24 Then
+                If NewSet.Tables(0).Rows(nn).Item("objTypeID") = objTypeImage Then
                     PictureBox1.Visible = True
                     DoImage = True
                     doImageGet(PictureBox1)
