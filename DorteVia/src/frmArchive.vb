@@ -119,11 +119,11 @@ Public Class frmArchive
 
         'build destination path and see if file exists
         Dim doStr As String = Desttext.Text
-        ' Despite its name, this holds the source file name with its leading backslash, e.g.
+        ' The source file name with its leading backslash, e.g.
         ' "C:\ZALVINIA\Projects\Spring.mdb" gives "\Spring.mdb", which is appended to the destination
         ' folder.
-        Dim Extension As String = SrcText.Text.Substring(SrcText.Text.LastIndexOfAny("\/".ToCharArray()))
-        doStr &= Extension
+        Dim SourceFileName As String = SrcText.Text.Substring(SrcText.Text.LastIndexOfAny("\/".ToCharArray()))
+        doStr &= SourceFileName
 
         If System.IO.File.Exists(doStr) Then
             ' The prompt shows only the file name part of the destination path.
@@ -1035,8 +1035,8 @@ archive_finished:
         Dim doStr As String = txtMDBDest.Text
         ' Same derivation as in the project tab: "\<filename>.mdb" is appended to the chosen
         ' folder.
-        Dim Extension As String = txtMDBSrc.Text.Substring(txtMDBSrc.Text.LastIndexOfAny("\/".ToCharArray()))
-        doStr &= Extension
+        Dim SourceFileName As String = txtMDBSrc.Text.Substring(txtMDBSrc.Text.LastIndexOfAny("\/".ToCharArray()))
+        doStr &= SourceFileName
 
         If System.IO.File.Exists(doStr) Then
             MSGR = MsgBox("Overwrite this file: " & doStr.Substring(doStr.LastIndexOf("\") + 1), MsgBoxStyle.Question + MsgBoxStyle.YesNo, "File Exists!")
