@@ -435,11 +435,8 @@ Public Class frmArchive
             End If
 
             Dim I As Integer
-            Dim theOuterPath, str As String
+            Dim str As String
             Dim thedataset As DataSet
-
-            'get Outerpath
-            theOuterPath = Stext.Text.Substring(Stext.Text.LastIndexOfAny("\/".ToCharArray()) + 1)
 
             'get shows from this project
             ShowList.Items.Clear()
@@ -549,7 +546,7 @@ Public Class frmArchive
     End Sub
 
     Private Sub StartButn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StartButn.Click
-        Dim theOuterPath As String, I As Integer, theInnerPath As String
+        Dim I As Integer, theInnerPath As String
         Dim thedataset As New DataSet
         Dim Go_Boolean As Boolean    'boolean as to whether we should move forward with the show tables after the Performances
         Dim thePackageID As Integer   'package id if show is part of a subscription PKG
@@ -591,8 +588,6 @@ Public Class frmArchive
         'check for Subscription Package __________________________________________________________________________________
         ActivityLog("Checking PKG/Subscription status...")
 
-        'get outerpath
-        theOuterPath = Stext.Text.Substring(Stext.Text.LastIndexOfAny("\/".ToCharArray()) + 1)
         theInnerPath = Stext.Text.Substring(Stext.Text.ToUpper.Replace("/", "\").IndexOf(driveMap.ToUpper.Replace("/", "\") & "\PROJECTS") + driveMap.Length)
 
         ' A single quote in the show name is doubled so the string literal stays closed, e.g.
