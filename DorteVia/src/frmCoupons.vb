@@ -313,10 +313,10 @@ Partial Public Class frmCoupons
 
     Private Sub DeleteButn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteButn.Click
         Dim i As Integer
-        Dim dusures As DialogResult
-        dusures = MsgBox("This will permanently remove the selected discount coupon from the Database..." & vbCrLf & vbCrLf & _
+        Dim answer As DialogResult
+        answer = MsgBox("This will permanently remove the selected discount coupon from the Database..." & vbCrLf & vbCrLf & _
                    "Click 'OK' to continue... 'CANCEL' otherwise", MsgBoxStyle.Critical + MsgBoxStyle.OkCancel, "Are You Sure?")
-        If dusures = DialogResult.Cancel Then Exit Sub
+        If answer = DialogResult.Cancel Then Exit Sub
         For i = 0 To ListBox1.Items.Count - 1
             ' Only the one selected coupon is deleted, even though the caption says "Selections".
             If ListBox1.SelectedIndex = i Then
@@ -340,7 +340,7 @@ Partial Public Class frmCoupons
 
     Private Sub AddNewCodeButn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddNewCodeButn.Click
         Dim i As Integer, j As Integer, ms As String, thisCode As Integer
-        Dim ds As DataSet, dusures As DialogResult
+        Dim ds As DataSet, answer As DialogResult
 
         If CodeNametext.Text = "" Then
             MsgBox("Please enter a Discount Code (name)...", MsgBoxStyle.Exclamation, "Sorry")
@@ -348,9 +348,9 @@ Partial Public Class frmCoupons
             Exit Sub
         End If
 
-        dusures = MsgBox("This will add a *new* discount code consisting of the currently selected performances in the currently selected Show..." & vbCrLf & vbCrLf & _
+        answer = MsgBox("This will add a *new* discount code consisting of the currently selected performances in the currently selected Show..." & vbCrLf & vbCrLf & _
                          "Click 'Yes' to continue.", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, "Add New Code")
-        If dusures <> DialogResult.Yes Then Exit Sub
+        If answer <> DialogResult.Yes Then Exit Sub
 
         ' The loop reaches Items.Count only when SelectedIndex is -1, that is, when no performance
         ' is selected.
@@ -484,12 +484,12 @@ Partial Public Class frmCoupons
 
     Private Sub AddToCode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddToCode.Click
         Dim i As Integer, j As Integer, ms As String, thisCode As Integer
-        Dim dusures As DialogResult
+        Dim answer As DialogResult
 
-        dusures = MsgBox("This will add the selected additional performances in the currently selected Show to this code..." & vbCrLf & vbCrLf & _
+        answer = MsgBox("This will add the selected additional performances in the currently selected Show to this code..." & vbCrLf & vbCrLf & _
                          "Click 'Yes' to continue.", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, _
                          "Add Additional Performances to Code")
-        If dusures <> DialogResult.Yes Then Exit Sub
+        If answer <> DialogResult.Yes Then Exit Sub
 
         For i = 0 To PerfList.Items.Count - 1
             If PerfList.SelectedIndex = i Then Exit For
@@ -547,12 +547,12 @@ Partial Public Class frmCoupons
 
     Private Sub RemovePerfsButn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemovePerfsButn.Click
         Dim i As Integer, j As Integer, ms As String, thisCode As Integer
-        Dim dusures As DialogResult
+        Dim answer As DialogResult
 
-        dusures = MsgBox("This will remove the selected performances from this code..." & vbCrLf & vbCrLf & _
+        answer = MsgBox("This will remove the selected performances from this code..." & vbCrLf & vbCrLf & _
                          "Click 'Yes' to continue.", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, _
                          "Add Additional Performances to Code")
-        If dusures <> DialogResult.Yes Then Exit Sub
+        If answer <> DialogResult.Yes Then Exit Sub
 
         For i = 0 To PerfList.Items.Count - 1
             If PerfList.SelectedIndex = i Then Exit For

@@ -150,7 +150,7 @@ Public Class frmInternet
 
     Private Sub Savebutn_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Savebutn.Click
         Dim i As Integer
-        Dim yorn As String
+        Dim showEntry As String
         Dim theProjX As String
         Dim sb As String()
         Dim u As Integer
@@ -164,7 +164,7 @@ Public Class frmInternet
         theProjX = theProjX.Substring(0, theProjX.IndexOf("]")) + ".mdb"
 
 
-        yorn = CStr(ShowList.Items.Item(OldIndex))
+        showEntry = CStr(ShowList.Items.Item(OldIndex))
 
         For i = 0 To PerfList.Items.Count - 1
             Dim x As String = PerfList.Items.Item(i).ToString
@@ -173,7 +173,7 @@ Public Class frmInternet
 
             ' Every listed performance is written, not only changed ones; unchecked rows,
             ' including past ones never checked, become False.
-            theDBClass.doExecute("Projects\" + theProjX, "UPDATE [" + yorn.Substring(0, yorn.IndexOf(" - [")) + "] SET [InternetSale]=" + CStr(IIf(PerfList.GetItemCheckState(i) = CheckState.Checked, True, False)) + " WHERE [PerfID]=" + CStr(u))
+            theDBClass.doExecute("Projects\" + theProjX, "UPDATE [" + showEntry.Substring(0, showEntry.IndexOf(" - [")) + "] SET [InternetSale]=" + CStr(IIf(PerfList.GetItemCheckState(i) = CheckState.Checked, True, False)) + " WHERE [PerfID]=" + CStr(u))
 
             If theDBClass.DBErrorString <> "" Then
                 MsgBox("There was an error updating the performance info: " + theProjX + " :" + theDBClass.DBErrorString, MsgBoxStyle.Critical, "Sorry")

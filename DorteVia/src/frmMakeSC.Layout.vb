@@ -366,12 +366,12 @@ Partial Public Class frmMakeSC
             End If
 
 
-            Dim wai() As String = SeatPlanList.Text.Split("|")
-            wai(0) = wai(0).Trim
+            Dim planParts() As String = SeatPlanList.Text.Split("|")
+            planParts(0) = planParts(0).Trim
             theDS = New DataSet
             ' Closing brackets in the plan name are doubled so the name stays inside the bracketed
             ' table identifier.
-            theDS = theDBClass.getMT_ProjectTbl("SELECT * FROM [SEAT_PLAN_" & wai(0).Replace("]", "]]") & "] ORDER BY [Seats]")
+            theDS = theDBClass.getMT_ProjectTbl("SELECT * FROM [SEAT_PLAN_" & planParts(0).Replace("]", "]]") & "] ORDER BY [Seats]")
 
             If theDBClass.DBErrorString <> "" Then
                 MsgBox("There was an error retrieving the SEAT_PLAN: " & theDBClass.DBErrorString, MsgBoxStyle.Information Or MsgBoxStyle.OkOnly, "Sorry")
