@@ -49,9 +49,8 @@ Public Class frmVerisign
             Me.Close()
             Me.Dispose()
         Else
-            Dim errText As String = theDBClass.DBErrorString
             RestoreVerisignRows(rsOldInfo)
-            MsgBox("There was an error trying to update the Credit Card Authorization info into the database... : " & errText, MsgBoxStyle.Critical, "Sorry")
+            MsgBox("There was an error trying to update the Credit Card Authorization info into the database... : " & theDBClass.DBErrorString, MsgBoxStyle.Critical, "Sorry")
         End If
     End Sub
 
