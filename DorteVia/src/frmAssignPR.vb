@@ -482,7 +482,8 @@ SkipThat:
         whichSeat = 1
 
         RowScroll.Minimum = 1
-        ' R is the last row read. In quadrants 1 and 2 the scroller never goes past 36, the rows of one quadrant.
+        ' R is the last row read. In quadrants 1 and 2 the scroller never goes past 36, the rows
+        ' of one quadrant.
         RowScroll.Maximum = CInt(IIf(R > 36, 36, R))
 
         ignoreThis = True
@@ -1021,9 +1022,9 @@ SkipThat:
     'Assign by Row
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         ' Sets the price model on the row picked on the scroller. The row is the quadrant's first
-        ' row plus RowScroll.Value - 1, less 36 in quadrants 3 and 4; for example, quadrant 1 with the scroller on 5 gives row
-        ' 5. Only PrModel changes here and nothing is repainted, so the new colours show when the
-        ' quadrant is redrawn.
+        ' row plus RowScroll.Value - 1, less 36 in quadrants 3 and 4; for example, quadrant 1 with
+        ' the scroller on 5 gives row 5. Only PrModel changes here and nothing is repainted, so the
+        ' new colours show when the quadrant is redrawn.
         Dim X As Integer, RR_END As Integer, theLeftButn As Integer
         If ctlImage(1).RC Is Nothing Then Exit Sub
 

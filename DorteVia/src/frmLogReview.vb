@@ -11,11 +11,11 @@ Public Class frmLogReview
             MsgBox("The 'ZALVINIAInternetSales' value in the DorteVia.config file is required...", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Sorry")
             Exit Sub
         End If
-        ' Full paths are listed so the selected text can be opened directly.
         If Not System.IO.Directory.Exists(ZALVINIAInternetSalesPATH & "\cgi-data\Internet Sales Logs\") Then
             MsgBox("The internet sales logs folder could not be found...", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Sorry")
             Exit Sub
         End If
+        ' Full paths are listed so the selected text can be opened directly.
         files = System.IO.Directory.GetFiles(ZALVINIAInternetSalesPATH & "\cgi-data\Internet Sales Logs\", "*.txt")
         For indx = 0 To UBound(files)
             Me.logList.Items.Add(files(indx))

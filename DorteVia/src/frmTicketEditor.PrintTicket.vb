@@ -155,8 +155,8 @@ Partial Public Class frmTicketEditor
 			End If
 			isGENERAL_ADMISSION = False
 			theDS = New System.Data.DataSet
-			' The performance is matched with # date delimiters. CStr(CDate(...)) writes the date
-			' in the current culture's format.
+			' The performance is matched with # date delimiters, the date written month-first as Jet
+			' reads it, whatever the machine's format.
 			theDS = theDBClass.getDatasetSubset(1, "SELECT [GeneralAdmission] FROM [" & theShowName_D & "] WHERE [Performances]=#" & CDate(theDateDescription.Substring(4)).ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#", "")
 			If theDBClass.DBErrorString <> "" Then
 				MsgBox("There was an error retrieving the GENERAL_ADMIN: " & theDBClass.DBErrorString, MsgBoxStyle.Information, "Sorry")
