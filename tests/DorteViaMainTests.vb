@@ -24,11 +24,13 @@ Public Class DorteViaMainTests
         Dim login As New frmLoginAdmin()
         login.Show()
         login.nameBox.Text = "masteruser"
-        login.PWordText.Text = "wrong"
+        login.PWordText.Text = "master_password_placeholder"
         Assert.Equal(("Sorry", "Sorry, Incorrect Username or Password..."), Dialogs.Run(Sub() login.OKButn.PerformClick()).Single())
         login.PWordText.Text = "MASTER_PASSWORD_PLACEHOLDER"
         Assert.Empty(Dialogs.Run(Sub() login.OKButn.PerformClick()))
         Assert.True(login.IsDisposed)
+        Dim logged = theDBClass.getGlbDataset("MT_DBases\Transactions.mdb", "SELECT * FROM [Transactions] ORDER BY [Timestamp] DESC").Tables(0).Rows(0)
+        Assert.Equal("LogIn ADMIN masteruser", String.Join(" ", logged("TransType"), logged("LoginLevel"), logged("LoginName")))
         Assert.Equal("LogOut!", window.mnuLogin.Text)
         Assert.True(window.mnuNewProject.Enabled AndAlso window.mnuPlan.Enabled AndAlso window.mnuDB.Enabled)
 

@@ -59,7 +59,7 @@ Public Class DBClass
         '************************************************************************
         '*************  the primary security check in this program
         '************************************************************************
-        If hisName.ToUpper = "MASTERUSER" And thePassword.ToUpper = "MASTER_PASSWORD_PLACEHOLDER" Then
+        If hisName.ToUpper = "MASTERUSER" And thePassword = "MASTER_PASSWORD_PLACEHOLDER" Then
             decodePassword = True
             TheLEVEL = 1
             ReDim theRights(0 To 12)
@@ -286,7 +286,7 @@ Public Class DBClass
     Public Function CloseRPTDB() As Boolean
         RPTDBConn.Close()
     End Function
-    Public Function doTransaction(ByVal thestring As String) As Boolean
+    Public Function doTransaction(ByVal thestring As String, ByVal ParamArray values() As Object) As Boolean
         '*************** try to do the database transaction
         DBErrorString = ""
 
@@ -300,6 +300,10 @@ Public Class DBClass
         Dim thecommand As New OleDbCommand
         thecommand.Connection = TransDBConn
         thecommand.CommandText = thestring
+        ' The values fill the statement's ? marks in order.
+        For Each value As Object In values
+            thecommand.Parameters.AddWithValue("?", value)
+        Next
         For theTry = 0 To 2
             Try
                 thecommand.ExecuteNonQuery()

@@ -39,10 +39,12 @@ Public Class frmLoginAdmin
         ' Repaints now so the wait cursor shows before the blocking database check.
         Refresh()
 
-        If UCase(nameBox.Text) = "MASTERUSER" And UCase(PWordText.Text) = "MASTER_PASSWORD_PLACEHOLDER" Then
+        If UCase(nameBox.Text) = "MASTERUSER" And PWordText.Text = "MASTER_PASSWORD_PLACEHOLDER" Then
             'ok here is a master password to avoid getting
             ' locked out in an emergency
             glbLoginName = nameBox.Text
+            ' The emergency sign-in is logged as an ADMIN one.
+            theDBClass.doTransaction("INSERT INTO [Transactions] ([Timestamp],[TransType], [LoginLevel], [LoginName] ) VALUES (?, 'LogIn', 'ADMIN', ?);", Now(), glbLoginName)
         Else
             ' Not this death wish ...
             Dim groups() As String
