@@ -221,6 +221,15 @@ Public Class CustomerTests
         Assert.Equal("Students' club", theDBClass.getDataset(0, "GroupText", "").Tables(0).Rows(0)("Group3Text"))
         groups.ExitButn.PerformClick()
         Assert.True(window.mnuARMGroups.Enabled AndAlso groups.IsDisposed)
+
+        ' With no GroupText row the boxes open blank and Update adds the row.
+        theDBClass.doCustomerExecute("DELETE FROM GroupText")
+        groups = New frmMakeGroups()
+        groups.Show()
+        groups.GPText1.Text = "Seniors"
+        Assert.Equal(("Thanks", "The Groups have been updated"), Dialogs.Run(Sub() groups.UpdateSecButn.PerformClick()).Single())
+        Assert.Equal("Seniors", theDBClass.getDataset(0, "GroupText", "").Tables(0).Rows(0)("Group1Text"))
+        groups.ExitButn.PerformClick()
     End Sub
 
     ''' <summary>frmCustomerInfo has no caller in this program (it is the box-office side's customer dialog): opened here as that caller would.</summary>
@@ -265,6 +274,7 @@ Public Class CustomerTests
 
         dialog = New frmCustomerInfo()
         dialog.Show()
+        Assert.Equal(("Sorry", "There was an ERROR updating this customer: no customer is selected."), Dialogs.Run(Sub() dialog.UpdateButn.PerformClick()).Single())
         dialog.ExitButn.PerformClick()
         Assert.Equal(-1, glbCustomerID)
     End Sub

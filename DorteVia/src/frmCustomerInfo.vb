@@ -219,6 +219,8 @@ Partial Public Class frmCustomerInfo
         Dim theCypher As New cypher
         Dim theDataset As New DataSet
 
+        ' Clearing the list for a new search leaves no selection.
+        If List1.SelectedIndex = -1 Then Exit Sub
         ' Element 1 is the CustomerID appended by loadList.
         theStr = List1.Items(List1.SelectedIndex).ToString.Split("|"c)
         'Populate Global Variables for Retrieval/Returning Customer!!!
@@ -318,6 +320,10 @@ Partial Public Class frmCustomerInfo
 
     Private Sub UpdateButn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdateButn.Click
         Dim theUpdateCommand As New OleDbCommand
+        If txtID.Text = "" Then
+            MsgBox("There was an ERROR updating this customer: no customer is selected.", MsgBoxStyle.Information, "Sorry")
+            Exit Sub
+        End If
 
 
         If IM_PELRADOR Then

@@ -329,6 +329,8 @@ Public Class frmCustomerInfoA
         Dim DoIt As New cypher
 
         theData = New DataSet
+        ' Clearing the list for a new search leaves no selection.
+        If List1.SelectedIndex = -1 Then Exit Sub
         ' Field 1 after "|" is the CustomerID.
         Dim SelLoc() As String = List1.Items(List1.SelectedIndex).ToString.Split("|")
         theData = theDBClass.getDatasetSubset(0, "SELECT * FROM [theCustomers] WHERE [CustomerID]=" & SelLoc(1), "")

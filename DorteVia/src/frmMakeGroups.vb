@@ -28,9 +28,8 @@ Public Class frmMakeGroups
             UpdateSecButn.Enabled = False
             Exit Sub
         Else
-            ' With no row in GroupText the boxes stay blank, and Update then changes nothing,
-            ' because it only updates rows and never inserts one.
-            If (theDataset.Tables(0).Rows.Count <> 0) Then
+            ' With no row in GroupText the boxes stay blank, and Update adds the row.
+            If theDataset IsNot Nothing AndAlso (theDataset.Tables(0).Rows.Count <> 0) Then
                 ' CStr throws on a NULL column, so each column must hold a string; an empty one
                 ' keeps that group off the displays.
                 GPText1.Text = CStr(theDataset.Tables(0).Rows(0).Item("Group1Text"))
@@ -59,6 +58,8 @@ Public Class frmMakeGroups
         '***********************************************************
         'Save the GROUP Text values
         '***********************************************************
+        ' The update only changes a row, so a missing row is added first.
+        If theDBClass.getDataset(0, "GroupText", "") Is Nothing Then theDBClass.doCustomerExecute("INSERT INTO [GroupText] ([Group1Text]) VALUES ('')")
 
         theDBClass.doCustomerExecute("UPDATE" & " [GroupText]" & " SET" & " [Group1Text]='" & GPText1.Text.Replace("'", "''") & "'," & " [Group2Text]='" & GPText2.Text.Replace("'", "''") & "'," & " [Group3Text]='" & GPText3.Text.Replace("'", "''") & "'," & " [Group4Text]='" & GPText4.Text.Replace("'", "''") & "'," & " [Group5Text]='" & GPText5.Text.Replace("'", "''") & "'," & " [Group6Text]='" & GPText6.Text.Replace("'", "''") & "'")
         If (theDBClass.DBErrorString <> "") Then
