@@ -200,13 +200,22 @@ Public Class SeatPlanTests
         ClickSeat(plan, 2, 1)
         Assert.StartsWith("'Block Seat Selection' across rows", Dialogs.Run(Sub() ClickSeat(plan, 3, 5, right:=True)).Single().Text)
         ClickSeat(plan, 2, 5, right:=True)
-        plan.StartWithText.Text = "1B"
-        Assert.StartsWith("The seat designator MUST BEGIN with a letter", Dialogs.Run(Sub() plan.GOButn.PerformClick()).Single().Text)
+        For Each bad In {"1B", ""}
+            plan.StartWithText.Text = bad
+            Assert.StartsWith("The seat designator MUST BEGIN with a letter", Dialogs.Run(Sub() plan.GOButn.PerformClick()).Single().Text)
+        Next
         plan.StartWithText.Text = "B10"
         plan.BeginR.Checked = True
         plan.IncrOpt2.Checked = True
         Assert.Equal("The Next SELECTED SEAT to its LEFT will be assigned: B12", Dialogs.Run(Sub() plan.GOButn.PerformClick(), "OK").Single().Text.Split({vbCrLf & vbCrLf}, StringSplitOptions.None)(1))
         Assert.Equal({"B18", "B16", "B10"}, {1, 2, 5}.Select(Function(c) Seat(2, c).KnownAs))
+
+        ' In block 2 a run is picked from its right end too.
+        plan.TotCap.SelectedIndex = 1
+        plan.QuadButn2.PerformClick()
+        ClickSeat(plan, 2, 5)
+        Assert.Empty(Dialogs.Run(Sub() ClickSeat(plan, 2, 1, right:=True)))
+        Assert.Equal(5, plan.ListBox1.Items.Count)
         Dialogs.Run(Sub() plan.ExitButn.PerformClick(), "Yes")
     End Sub
 

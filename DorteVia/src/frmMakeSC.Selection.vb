@@ -224,7 +224,7 @@ Partial Public Class frmMakeSC
         ' along the row first and then left.
         If ShiftIsDown Then
             index = whichSeat
-            Do While ctlImage(index).Top = ctlImage(whichSeat).Top And index < 2700
+            Do While ctlImage(index).Top = ctlImage(whichSeat).Top And index < ctlImageCount
                 index += 1
                 If ctlImage(index).Tag.Substring(0, 1) = "Y" Then
                     x = index
@@ -478,7 +478,7 @@ bypass:
     End Sub
 
     Private Sub GOButn_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles GOButn.Click
-        If IsNumeric(StartWithText.Text.Substring(0, 1)) Then
+        If StartWithText.Text = "" OrElse IsNumeric(StartWithText.Text.Substring(0, 1)) Then
             MsgBox("The seat designator MUST BEGIN with a letter, i.e. 'A101'" & vbCrLf & vbCrLf & StartWithText.Text & " is illegal", MsgBoxStyle.Critical, "Sorry")
             StartWithText.Focus()
             Exit Sub
