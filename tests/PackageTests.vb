@@ -216,6 +216,14 @@ Public Class PackageTests
         text.OKButn.PerformClick()
         Assert.Equal(String.Join(vbCrLf, made).Replace("\", "\\"), File.ReadAllText(packagesText))
 
+        ' With no server data path, OK offers to save the file locally.
+        Dim cgiData = ZALVINIAInternetSalesCGI_DATAPATH
+        ZALVINIAInternetSalesCGI_DATAPATH = ""
+        Dim local As New frmPKGTextFile With {.MdiParent = window}
+        Assert.StartsWith("The 'ZALVINIAInternetSalesCGI_DATA' value", Dialogs.Run(Sub() local.Show()).Single().Text)
+        Assert.Equal(("No Direct Connection to Server", "Create this file locally?"), Dialogs.Run(Sub() local.OKButn.PerformClick(), "No").Single())
+        ZALVINIAInternetSalesCGI_DATAPATH = cgiData
+
         thisProject = "NO OPEN PROJECT"
         Dim again As New frmPKGTextFile With {.MdiParent = window}
         Assert.Equal(("Sorry", "Please select a PROJECT..."), Dialogs.Run(Sub() again.Show()).Single())

@@ -65,7 +65,7 @@ Public Class frmPKGTextFile
 
         If ZALVINIAInternetSalesCGI_DATAPATH = "" Then
             MsgBox("The 'ZALVINIAInternetSalesCGI_DATA' value in the DorteVia.config file is required if you leter choose to save your packages text file to your server...", MsgBoxStyle.Critical, "Sorry")
-            OKButn.Enabled = False
+            ' OK stays enabled: without a server path it offers to save the file locally.
             Exit Sub
         End If
 
