@@ -232,6 +232,25 @@ Public Class DatabaseToolsTests
         Dim saved = {"ALWAYS 0 1 False", "MAILINGFEE 2 0 False", "VISA 1 2.5 True", "AMEX 2 1.75 False"}
         Assert.Equal(saved, Rows("Projects\Charges.mdb", "SELECT * FROM ServiceCharges"))
         Assert.Equal(saved, Rows("MT_DBases\MT_Project.mdb", "SELECT * FROM ServiceCharges"))
+
+        ' Where the amounts are written with a decimal comma and the currency symbol is two letters, the
+        ' amounts and a 21-letter card name are saved whole.
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture, symbol = theDBClass.GetCurrencySymbol
+        Try
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+            theDBClass.GetCurrencySymbol = "kr"
+            charges = New frmServiceChg()
+            charges.Show()
+            charges.NewCardText.Text = "DINERS CLUB INTERNATL"
+            charges.ChargeOpt.Checked = True
+            charges.ChrgText.Text = "0.25"
+            charges.AddNewButn.PerformClick()
+            Dialogs.Run(Sub() charges.OKButn.PerformClick(), "No")
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+            theDBClass.GetCurrencySymbol = symbol
+        End Try
+        Assert.Equal(saved.Append("DINERS CLUB INTERNATL 0 0.25 False"), Rows("Projects\Charges.mdb", "SELECT * FROM ServiceCharges"))
     End Sub
 
     <Fact>

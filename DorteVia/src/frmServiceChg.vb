@@ -45,7 +45,7 @@ Public Class frmServiceChg
             If DS.Tables(0).Rows(I).Item("ServiceChargeType") = 0 Or DS.Tables(0).Rows(I).Item("ServiceChargeType") = 2 Then
                 S = S & theDBClass.GetCurrencySymbol
             End If
-            S = S & DS.Tables(0).Rows(I).Item("ServiceChargeAmt")
+            S = S & Convert.ToString(DS.Tables(0).Rows(I).Item("ServiceChargeAmt"), System.Globalization.CultureInfo.InvariantCulture)
             If DS.Tables(0).Rows(I).Item("ServiceChargeType") = 1 Then
                 S = S & "%"
             End If
@@ -102,8 +102,8 @@ Public Class frmServiceChg
             NewCardText.Enabled = False
             AddNewButn.Text = "Update MAILING FEE"
         Else
-            ' Columns 0 to 22 hold the padded name.
-            NewCardText.Text = List1.SelectedItem.ToString.Substring(0, 23).Trim
+            ' Columns 0 to 23 hold the padded name.
+            NewCardText.Text = List1.SelectedItem.ToString.Substring(0, 24).Trim
             AddNewButn.Text = "Update Selected Card"
         End If
 
@@ -117,15 +117,15 @@ Public Class frmServiceChg
                 ChargeOpt1.Checked = False
                 ChargeOpt2.Checked = False
             End If
-            ' Skips the symbol at column 24, so this assumes a one-character symbol. Val stops at
-            ' the padding, e.g. "1.5    " gives 1.5.
-            ChrgText.Text = Val(List1.SelectedItem.Substring(25, 8))
+            ' Skips the symbol that starts at column 24. Val stops at the padding, e.g. "1.5    "
+            ' gives 1.5.
+            ChrgText.Text = Convert.ToString(Val(List1.SelectedItem.Substring(24 + Len(theDBClass.GetCurrencySymbol), 8)), System.Globalization.CultureInfo.InvariantCulture)
             ChargeOpt1.Checked = False
         Else
             ' For percent rows the amount runs from column 24 up to the "%", e.g. "2.5%" gives
             ' 2.5.
-            ChrgText.Text = Val(List1.SelectedItem.Substring(24, _
-                                List1.SelectedItem.indexof("%") - 24))
+            ChrgText.Text = Convert.ToString(Val(List1.SelectedItem.Substring(24, _
+                                List1.SelectedItem.indexof("%") - 24)), System.Globalization.CultureInfo.InvariantCulture)
             ChargeOpt.Checked = False
             ChargeOpt1.Checked = True
             ChargeOpt2.Checked = False
@@ -155,12 +155,12 @@ Public Class frmServiceChg
         S = NewCardText.Text & Space(24 - Len(NewCardText.Text))
         If ChargeOpt.Checked Then
             S = S & theDBClass.GetCurrencySymbol & _
-            Val(ChrgText.Text)
+            Convert.ToString(Val(ChrgText.Text), System.Globalization.CultureInfo.InvariantCulture)
         ElseIf ChargeOpt2.Checked Then
             S = S & theDBClass.GetCurrencySymbol & _
-            Val(ChrgText.Text)
+            Convert.ToString(Val(ChrgText.Text), System.Globalization.CultureInfo.InvariantCulture)
         Else
-            S = S & Val(ChrgText.Text) & "%"
+            S = S & Convert.ToString(Val(ChrgText.Text), System.Globalization.CultureInfo.InvariantCulture) & "%"
         End If
         S = S & Space(36 - Len(S))
         S = S & IIf(Use_CID_Chk.Checked, "Y", "N")
@@ -209,18 +209,18 @@ Public Class frmServiceChg
     Private Sub OKButn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OKButn.Click
         Dim I As Integer, S As String, J As Integer
         Dim Res As MsgBoxResult
-        Dim T As String, U As String
+        Dim T As String, U As Double
 
         ' The list is the whole source of truth: every row is deleted, then one row per list item
         ' is inserted.
         theDBClass.doProjectExecute("DELETE * FROM [ServiceCharges]")
 
         For I = 0 To List1.Items.Count - 1
-            T = List1.Items(I).substring(0, 19).trim
+            T = List1.Items(I).substring(0, 24).trim
             ' A currency symbol means a flat fee; the PerTicket tag selects type 0 and anything
             ' else type 2.
             If List1.Items(I).IndexOf(theDBClass.GetCurrencySymbol) <> -1 Then
-                U = Val(List1.Items(I).Substring(25, 8))
+                U = Val(List1.Items(I).Substring(24 + Len(theDBClass.GetCurrencySymbol), 8))
                 If List1.Items(I).indexof("PerTicket") <> -1 Then
                     J = 0
                 Else
@@ -240,7 +240,7 @@ Public Class frmServiceChg
             theDBClass.doProjectExecute("INSERT INTO [ServiceCharges] ([CardType]," & _
                  "[ServiceChargeType],[ServiceChargeAmt], [Use_CID]) VALUES " & _
                               "('" & _
-                              Replace(T, "'", "''") & "', " & J & ", " & U & ", " & S & ")")
+                              Replace(T, "'", "''") & "', " & J & ", " & Convert.ToString(U, System.Globalization.CultureInfo.InvariantCulture) & ", " & S & ")")
         Next
         Res = MsgBox("Make these settings the default for all *new* projects and " & _
                      "*new archive* files?", _
@@ -250,9 +250,9 @@ Public Class frmServiceChg
         If Res = MsgBoxResult.Yes Then
             theDBClass.doMTProjectExecute("DELETE * FROM [ServiceCharges]")
             For I = 0 To List1.Items.Count - 1
-                T = List1.Items(I).substring(0, 19).trim
+                T = List1.Items(I).substring(0, 24).trim
                 If List1.Items(I).IndexOf(theDBClass.GetCurrencySymbol) <> -1 Then
-                    U = Val(List1.Items(I).Substring(25, 8))
+                    U = Val(List1.Items(I).Substring(24 + Len(theDBClass.GetCurrencySymbol), 8))
                     If List1.Items(I).indexof("PerTicket") <> -1 Then
                         J = 0
                     Else
@@ -274,7 +274,7 @@ Public Class frmServiceChg
                 theDBClass.doMTProjectExecute("INSERT INTO [ServiceCharges] ([CardType]," & _
                      "[ServiceChargeType],[ServiceChargeAmt], [Use_CID]) VALUES " & _
                                   "('" & _
-                                  Replace(T, "'", "''") & "', " & J & ", " & U & ", " & S & ")")
+                                  Replace(T, "'", "''") & "', " & J & ", " & Convert.ToString(U, System.Globalization.CultureInfo.InvariantCulture) & ", " & S & ")")
 
             Next
         End If
