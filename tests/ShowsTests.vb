@@ -198,6 +198,11 @@ Public Class ShowsTests
         models.ListBox1.SelectedIndex = 0
         models.RemoveButn.PerformClick()
         Assert.Equal("1 Rear Stalls 27.5 15", stored().Single())
+        ' A model priced all zero keeps its place in the reloaded list, which is its ModelID.
+        AddModel(models, "Comp", "0", "0")
+        Dialogs.Raise(models.ShowNamesList, "SelectedIndexChanged", EventArgs.Empty)
+        models.ListBox1.SelectedIndex = 1
+        Assert.Equal("Comp", models.PrMDescModText.Text)
         Assert.Equal(("Price Models Assigned!", "Please proceed with assigning price codes to the seats ..."), Dialogs.Run(Sub() models.ExitButn.PerformClick()).Single())
         Assert.True(models.IsDisposed AndAlso shows.AssignPrModelButn.Enabled)
     End Sub
@@ -260,10 +265,16 @@ Public Class ShowsTests
             shows.ADDGAChk.Checked = True
             shows.AddPerfButn.PerformClick()
         Next
+        Assert.Equal("This Performance already exists...", Dialogs.Run(Sub() shows.AddPerfButn.PerformClick()).Single().Text)
+        Assert.Equal(2, shows.PerfList.Items.Count)
         Assert.Equal({"1", "1", "1", "1", "2", "2", "2", "2"}, PriceModels("Lear_2"))
         shows.PerfList.SelectedIndex = 0
         Assert.StartsWith("Mon Jun 15, 2026  07:30 PM ", shows.PerfList.Text)
         Assert.Equal(("06/15/26", "07:30 PM", True), (shows.PerfDateMod.Text, shows.PerfTimeMod.Text, shows.MODGAChk.Checked))
+        shows.PerfDateMod.Text = "06/20/26"
+        shows.PerfTimeMod.SelectedItem = "02:00 PM"
+        Assert.Equal("This Performance (Sat Jun 20, 2026  02:00 PM) ALREADY EXISTS!", Dialogs.Run(Sub() shows.UpdatePerfButn.PerformClick()).Single().Text)
+        shows.PerfTimeMod.SelectedItem = "07:30 PM"
         shows.PerfDateMod.Text = "06/16/26"
         shows.MODGAChk.Checked = False
         Assert.Equal("Performance Updated!", Dialogs.Run(Sub() shows.UpdatePerfButn.PerformClick(), "OK").Last().Text)

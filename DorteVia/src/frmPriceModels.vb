@@ -335,8 +335,8 @@ Public Class frmPriceModels
         clearInput()
         ' and the filling has begun....
         If Not NewDataSet4 Is Nothing AndAlso NewDataSet4.Tables(0).Rows.Count <> 0 Then
-            ' Only rows with at least one non-zero amount get a list line. A model whose amounts
-            ' are all zero is not shown.
+            ' Every row gets a list line, a model whose amounts are all zero too, so that each
+            ' line's position plus 1 stays its ModelID.
             For rowCnt = 0 To NewDataSet4.Tables(0).Rows.Count - 1
                 catPlz = False
                 ' Only the first row's description is loaded into the add box.
@@ -358,9 +358,7 @@ Public Class frmPriceModels
                         If Val(CatText(catCnt).Text) <> 0 Then catPlz = True
                     Next
                 End If
-                If catPlz = True Then
-                    CreateListBoxLine()
-                End If
+                CreateListBoxLine()
             Next
             NewDataSet4.Clear()
             NewDataSet4.Dispose()

@@ -14,7 +14,8 @@ Partial Public Class frmShows
         End If
         Dim I As Integer
         For I = 0 To PerfList.Items.Count - 1
-            If PerfList.Items(I) = Format(CDate(PerfDateAdd.Text & " " & PerfTimeAdd.Text), "ddd MMM dd, yyyy  hh:mm tt") Then
+            ' An entry is the date and time, padding, then "|" and the PerfID.
+            If PerfList.Items(I).ToString.Split("|"c)(0).Trim = Format(CDate(PerfDateAdd.Text & " " & PerfTimeAdd.Text), "ddd MMM dd, yyyy  hh:mm tt") Then
                 MsgBox("This Performance already exists...", MsgBoxStyle.OkOnly, "Sorry")
                 Exit Sub
             End If

@@ -305,7 +305,8 @@ Partial Public Class frmShows
 
         Dim newStr2 As String = Format(CDate(PerfDateMod.Text & " " & PerfTimeMod.Text), "ddd MMM dd, yyyy  hh:mm tt")
         For i = 0 To PerfList.Items.Count - 1
-            If (newStr2 = PerfList.Items(i)) Then
+            ' The performance being modified may keep its own date and time.
+            If i <> PerfList.SelectedIndex AndAlso newStr2 = PerfList.Items(i).ToString.Split("|"c)(0).Trim Then
                 MsgBox("This Performance (" & newStr2 & ") ALREADY EXISTS!", vbOKOnly, "Please Try Again.")
                 PerfDateMod.Focus()
                 Exit Sub
