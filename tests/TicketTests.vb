@@ -105,8 +105,12 @@ Public Class TicketTests
         Assert.DoesNotContain(seat, Boxes())
         Dialogs.Run(Sub() te.DelAllButn.PerformClick(), "No")
         Assert.Equal(5, Boxes().Count)
+        te.aTextObject_Click(Boxes()(0), EventArgs.Empty)
         Assert.Equal("This action will remove ALL OBJECTS from the design...", Dialogs.Run(Sub() te.DelAllButn.PerformClick(), "Yes").Single().Text)
         Assert.Empty(Boxes())
+        ' Nothing is selected now, so nudging and deleting do nothing.
+        te.NButnL.PerformClick()
+        Assert.Empty(Dialogs.Run(Sub() te.DelObjButn.PerformClick(), "Yes"))
     End Sub
 
     <Fact>
@@ -193,6 +197,22 @@ Public Class TicketTests
         Assert.StartsWith("ViewPro print page 1 of 1", shown)
         Assert.Contains("bold: PETER PAN", shown)
         Assert.DoesNotContain("rectangle", shown)
+    End Sub
+
+    <Fact>
+    Public Sub TheBarCodeMovesWithTheMarginsLikeTheOtherFields()
+        Pick(0)
+        te.TicketObjList.SelectedItem = te.TicketObjList.Items.Cast(Of String).Single(Function(s) s.StartsWith("BAR CODE "))
+        te.AddObjectButn.PerformClick()
+        Dim firstBar = Function(margin As String)
+                           te.txtMargLEFT.Text = margin
+                           te.txtMargTOP.Text = margin
+                           Dim line = Printed(Sub() te.ViewButn.PerformClick()).Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries).First(Function(l) l.EndsWith(": *"))
+                           te.ENDVPFrameButn.PerformClick()
+                           Return line.Split(" "c).Where(Function(w) w.StartsWith("x=") OrElse w.StartsWith("y=")).Select(Function(w) CInt(w.Substring(2))).ToArray()
+                       End Function
+        Dim unmoved = firstBar("0")
+        Assert.Equal({unmoved(0) + 720, unmoved(1) + 720}, firstBar("0.5"))
     End Sub
 
     <Fact>

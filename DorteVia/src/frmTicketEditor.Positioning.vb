@@ -23,6 +23,9 @@ Partial Public Class frmTicketEditor
             Me.Controls.Remove(aTextObject(i))
         Next
         theSelectedObjectIndex = -1
+        ' Nothing is selected now, so the nudge and delete buttons go off until an object is picked.
+        NudgeFrame.Enabled = False
+        DelObjButn.Enabled = False
 
         grpIMAGE.Visible = False
         If PictureBox1.Visible Then
@@ -167,10 +170,12 @@ Partial Public Class frmTicketEditor
         Dim theX, theY As Single
 
         P = New Pen(Color.Red, 1)
+        ' One drawing surface for all the marks; it and the pen are released at the end.
+        Dim g As Graphics = Me.CreateGraphics
 
         theValue = Val(WidthText.Text)
         ' Wipes the marks from the previous size before the new ones are drawn.
-        Me.CreateGraphics.Clear(Color.White)
+        g.Clear(Color.White)
 
         ' Int drops any part inch. For 3.5 inches, this loop draws ticks 0 to 3 and the tenths
         ' loop draws 0 to 35.
@@ -180,20 +185,20 @@ Partial Public Class frmTicketEditor
             theY = TicketOutline.Top
             ' Inch ticks are 10 pixels long and point away from the outline. The tenth ticks are 5
             ' pixels long, so where both fall on the same spot the inch tick still shows.
-            Me.CreateGraphics.DrawLine(P, theX, theY, theX, theY - 10)
+            g.DrawLine(P, theX, theY, theX, theY - 10)
             'Bottom
             theY = ((TicketOutline.Top + TicketOutline.Height)) - IIf(z = 0, 0, 1)
-            Me.CreateGraphics.DrawLine(P, theX, theY, theX, theY + 10)
+            g.DrawLine(P, theX, theY, theX, theY + 10)
         Next
 
         For z = 0 To CInt(Int(theValue * 10))
             'Top
             theX = ((TicketOutline.Left + PixelsFromTwipsX(CInt(((z / 10) * VPtwipsPerInch))))) - IIf(z = 0, 0, 1)
             theY = TicketOutline.Top
-            Me.CreateGraphics.DrawLine(P, theX, theY, theX, theY - 5)
+            g.DrawLine(P, theX, theY, theX, theY - 5)
             'Bottom
             theY = ((TicketOutline.Top + TicketOutline.Height)) - IIf(z = 0, 0, 1)
-            Me.CreateGraphics.DrawLine(P, theX, theY, theX, theY + 5)
+            g.DrawLine(P, theX, theY, theX, theY + 5)
         Next
 
         theValue = Val(HeightText.Text)
@@ -201,20 +206,22 @@ Partial Public Class frmTicketEditor
             'Left
             theY = ((TicketOutline.Top + PixelsFromTwipsY((z * VPtwipsPerInch)))) - IIf(z = 0, 0, 1)
             theX = TicketOutline.Left
-            Me.CreateGraphics.DrawLine(P, theX, theY, theX - 10, theY)
+            g.DrawLine(P, theX, theY, theX - 10, theY)
             'Right
             theX = ((TicketOutline.Left + TicketOutline.Width)) - IIf(z = 0, 0, 1)
-            Me.CreateGraphics.DrawLine(P, theX, theY, theX + 10, theY)
+            g.DrawLine(P, theX, theY, theX + 10, theY)
         Next
         For z = 0 To CInt(Int(theValue * 10))
             'Left
             theY = ((TicketOutline.Top + PixelsFromTwipsY(CInt((z / 10) * VPtwipsPerInch)))) - IIf(z = 0, 0, 1)
             theX = TicketOutline.Left
-            Me.CreateGraphics.DrawLine(P, theX, theY, theX - 5, theY)
+            g.DrawLine(P, theX, theY, theX - 5, theY)
             'Right
             theX = ((TicketOutline.Left + TicketOutline.Width)) - IIf(z = 0, 0, 1)
-            Me.CreateGraphics.DrawLine(P, theX, theY, theX + 5, theY)
+            g.DrawLine(P, theX, theY, theX + 5, theY)
         Next
+        g.Dispose()
+        P.Dispose()
 
     End Sub
 

@@ -269,10 +269,10 @@ Partial Public Class frmTicketEditor
 					ViewPro1.FontItalic = False
 					theBarCode = "*01-02-345678*"
 
-					ViewPro1.CurrentX = doCoordsX(aTextObject(theI).Left)
-					' Barcode placement adds 150 twips down but no margins, unlike the other
-					' fields.
-					ViewPro1.CurrentY = doCoordsY(aTextObject(theI).Top) + 150
+					' The margins are added as for the other fields, and the barcode 150 twips
+					' further down.
+					ViewPro1.CurrentX = CInt(doCoordsX(aTextObject(theI).Left) + LMARG * 1440)
+					ViewPro1.CurrentY = CInt(doCoordsY(aTextObject(theI).Top) + 150 + TMARG * 1440)
 
 					' The barcode is drawn one character at a time. Each step advances by the
 					' character's width plus 30 twips before drawing, so even the first character
